@@ -1,0 +1,417 @@
+''' <summary>
+''' Picks, per the dialog title, between adding a process with a priority class or with a set of
+''' allowed CPUs, and saves the choice both to Main's lists and to the registry.
+''' </summary>
+Public Class Dialog1
+
+    Dim onoma As String
+    Dim priorr As String
+    Dim priNo As Integer
+
+    Private Sub Dialog1_Load(ByVal sender As System.Object, _
+                             ByVal e As System.EventArgs) Handles MyBase.Load
+        ListView1.Items.Clear()
+        ImageList1.Images.Clear()
+
+        Dim IconCount As Integer = 0
+        Dim myItem As ListViewItem
+
+        ' The title chosen by the caller selects the mode: a match shows the priority panel,
+        ' anything else shows the CPU panel.
+        If Me.Text = Main.Dlgs_Dlg1(11) Then
+            Panel1.Visible = True
+            Panel2.Visible = False
+
+            For Each radio As Process In Process.GetProcesses
+                ' Reading PriorityClass or MainModule throws for processes this user cannot open.
+                ' The half-built row is then removed, so only fully readable processes are listed.
+                Try
+                    myItem = ListView1.Items.Add(radio.ProcessName)
+                    myItem.SubItems.Add(radio.PriorityClass.ToString)
+
+                    ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
+                                          (radio.MainModule.FileVersionInfo.FileName))
+                    ' IconCount only advances after an icon was added, so each row's ImageIndex
+                    ' stays aligned with ImageList1 even when rows are skipped.
+                    myItem.ImageIndex = IconCount
+
+                    IconCount += 1
+                Catch
+                    myItem.Remove()
+                End Try
+            Next
+        Else
+            Panel1.Visible = False
+            Panel2.Visible = True
+
+            For Each checkbox As Process In Process.GetProcesses
+                Try
+                    myItem = ListView1.Items.Add(checkbox.ProcessName)
+                    myItem.SubItems.Add(RENameCPu(checkbox.ProcessorAffinity.ToInt32))
+                    ' This third subitem holds the raw affinity mask. With only two columns it is
+                    ' never shown, but CPU123 reads it back from SubItems(2).
+                    myItem.SubItems.Add(checkbox.ProcessorAffinity.ToInt32)
+
+                    ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
+                                          (checkbox.MainModule.FileVersionInfo.FileName))
+                    myItem.ImageIndex = IconCount
+
+                    IconCount += 1
+                Catch
+                    myItem.Remove()
+                End Try
+            Next
+
+            ' Only 2 or 3 processors disable boxes. Any other count leaves all four boxes enabled.
+            Dim CPUcount As Integer = Environment.GetEnvironmentVariable("NUMBER_OF_PROCESSORS")
+            If CPUcount = 2 Then
+                KryptonCheckBox3.Enabled = False
+                KryptonCheckBox4.Enabled = False
+            End If
+            If CPUcount = 3 Then
+                KryptonCheckBox4.Enabled = False
+            End If
+        End If
+        Check_Values()
+        ToolStripStatusLabel1.Text = " " & Main.Dlgs_Dlg1(13) & " " & ListView1.Items.Count
+    End Sub
+
+    ''' <summary>
+    ''' Drops any row whose process name came back empty.
+    ''' </summary>
+    Private Sub Check_Values()
+        Dim itm As ListViewItem
+        For Each itm In ListView1.Items
+            If itm.SubItems(0).Text = "" Then
+                itm.Remove()
+            End If
+        Next
+    End Sub
+    Private Sub Me_Close() Handles KryptonButton2.Click
+        Me.Close()
+    End Sub
+    ''' <summary>
+    ''' Rebuilds the list the same way as Dialog1_Load, keeping the mode that the visible panel
+    ''' shows.
+    ''' </summary>
+    Private Sub Refresh_Processes() Handles KryptonButton1.Click
+        ImageList1.Images.Clear()
+        ListView1.Items.Clear()
+        Dim IconCount As Integer = 0
+        Dim myItem As ListViewItem
+
+        If Panel1.Visible = True Then
+
+            For Each radio As Process In Process.GetProcesses
+                Try
+                    myItem = ListView1.Items.Add(radio.ProcessName)
+                    myItem.SubItems.Add(radio.PriorityClass.ToString)
+                    ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
+                                          (radio.MainModule.FileVersionInfo.FileName))
+                    myItem.ImageIndex = IconCount
+                    IconCount += 1
+                Catch
+                    myItem.Remove()
+                End Try
+            Next
+        Else
+            For Each checkbox As Process In Process.GetProcesses
+                Try
+                    myItem = ListView1.Items.Add(checkbox.ProcessName)
+                    myItem.SubItems.Add(RENameCPu(checkbox.ProcessorAffinity.ToInt32))
+                    myItem.SubItems.Add(checkbox.ProcessorAffinity.ToInt32)
+                    ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
+                                          (checkbox.MainModule.FileVersionInfo.FileName))
+                    myItem.ImageIndex = IconCount
+                    IconCount += 1
+                Catch
+                    myItem.Remove()
+                End Try
+            Next
+        End If
+        ToolStripStatusLabel1.Text = " " & Main.Dlgs_Dlg1(13) & " " & ListView1.Items.Count
+    End Sub
+    ''' <summary>
+    ''' On deselection SelectedItems is empty, so index 0 throws. The empty Catch ignores it, and
+    ''' onoma keeps the last selected name.
+    ''' </summary>
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles ListView1.SelectedIndexChanged
+        If Panel1.Visible = True Then
+            Try
+                onoma = ListView1.SelectedItems(0).Text
+                priority_Radio()
+            Catch
+            End Try
+        Else
+            Try
+                onoma = ListView1.SelectedItems(0).Text
+                CPU123()
+            Catch
+            End Try
+        End If
+    End Sub
+    Private Sub Button1_Click() Handles KryptonButton3.Click
+        If Panel1.Visible = True Then
+            If ListView1.SelectedItems.Count = 0 OrElse ListView1.SelectedItems(0).Text = "" Then
+                Exit Sub
+            End If
+            If KryptonRadioButton1.Checked = False And KryptonRadioButton2.Checked = False And _
+                            KryptonRadioButton3.Checked = False And _
+                            KryptonRadioButton4.Checked = False And _
+                            KryptonRadioButton5.Checked = False And KryptonRadioButton6.Checked = False Then
+
+                MsgBox(Main.Dlgs_Dlg1(4), vbInformation, "Gartalin CPU Accelerator")
+                Exit Sub
+            End If
+            Dim prosthiki As ListViewItem
+            Dim prosthiki1 As ListViewItem
+
+            ' Only one entry per name is kept. Cancel leaves the old entry untouched, while OK
+            ' removes it before the new one is added.
+            For Each prosthiki1 In Main.ListView1.Items
+                If prosthiki1.Text = onoma Then
+                    If MessageBox.Show(Main.Dlgs_Dlg1(5) & " '" & onoma & "' " & _
+                                       Main.Dlgs_Dlg1(8), Me.Text, _
+                       MessageBoxButtons.OKCancel, MessageBoxIcon.Information) = _
+                       Windows.Forms.DialogResult.Cancel Then
+                        Exit Sub
+                    End If
+                    prosthiki1.Remove()
+                End If
+            Next
+            ' Re-read the radios here, since the user may have changed them after selecting the
+            ' row.
+            priority_Radio()
+            prosthiki = Main.ListView1.Items.Add(onoma)
+            prosthiki.SubItems.Add(priorr)
+            prosthiki.SubItems.Add(priNo)
+
+            ' The value name is the process name, so adding the same process again overwrites its
+            ' stored priority.
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator\Exclude", _
+            onoma, priNo)
+
+            MsgBox(Main.Dlgs_Dlg1(5) & " '" & onoma & "' " & Main.Dlgs_Dlg1(9), _
+            vbInformation, "Gartalin CPU Accelerator")
+        Else
+            If ListView1.SelectedItems.Count = 0 OrElse ListView1.SelectedItems(0).Text = "" Then
+                Exit Sub
+            End If
+            ' CheckboxesCPU is only reached after this check, so it never runs with every box
+            ' clear.
+            If KryptonCheckBox1.Checked = False And _
+            KryptonCheckBox2.Checked = False And _
+            KryptonCheckBox3.Checked = False And _
+            KryptonCheckBox4.Checked = False Then
+                MsgBox(Main.Dlgs_Dlg2, vbCritical, "Gartalin CPU Accelerator")
+                Exit Sub
+            End If
+            Dim prosthiki As ListViewItem
+            Dim prosthiki1 As ListViewItem
+            For Each prosthiki1 In Main.ListView2.Items
+                If prosthiki1.Text = onoma Then
+                    If MessageBox.Show(Main.Dlgs_Dlg1(5) & " '" & onoma & "' " & _
+                                       Main.Dlgs_Dlg1(3), "Gartalin CPU Accelerator", _
+                       MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.Cancel Then
+                        Exit Sub
+                    End If
+                    prosthiki1.Remove()
+                End If
+            Next
+
+            prosthiki = Main.ListView2.Items.Add(onoma)
+            prosthiki.SubItems.Add(RENameCPu(CheckboxesCPU))
+            prosthiki.SubItems.Add(CheckboxesCPU)
+
+            ' The affinity mask is stored under the process name. For example, CPU0 plus CPU2
+            ' gives 5.
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator\CPUManage", _
+                 onoma, CheckboxesCPU)
+
+            MsgBox(Main.Dlgs_Dlg1(5) & " '" & onoma & "' " & Main.Dlgs_Dlg1(6) & " (" & RENameCPu(CheckboxesCPU) & _
+                    ") " & Main.Dlgs_Dlg1(10), vbOKOnly, "Process added successfully")
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The numbers equal the ProcessPriorityClass values: Idle 64, BelowNormal 16384, Normal 32,
+    ''' AboveNormal 32768, High 128, RealTime 256.
+    ''' </summary>
+    Private Sub priority_Radio()
+        If KryptonRadioButton1.Checked = True Then
+            priorr = KryptonRadioButton1.Text
+            priNo = 64
+        ElseIf KryptonRadioButton2.Checked = True Then
+            priorr = KryptonRadioButton2.Text
+            priNo = 16384
+        ElseIf KryptonRadioButton3.Checked = True Then
+            priorr = KryptonRadioButton3.Text
+            priNo = 32
+        ElseIf KryptonRadioButton4.Checked = True Then
+            priorr = KryptonRadioButton4.Text
+            priNo = 32768
+        ElseIf KryptonRadioButton5.Checked = True Then
+            priorr = KryptonRadioButton5.Text
+            priNo = 128
+        ElseIf KryptonRadioButton6.Checked = True Then
+            priorr = KryptonRadioButton6.Text
+            priNo = 256
+        End If
+    End Sub
+    ''' <summary>
+    ''' Sets the boxes from the stored mask of the selected row.
+    ''' </summary>
+    Private Sub CPU123()
+        Dim CPUS As Integer = ListView1.SelectedItems(0).SubItems(2).Text
+        Dim CPUcount As Integer = Environment.GetEnvironmentVariable("NUMBER_OF_PROCESSORS")
+
+        ' All boxes are cleared first so the previous row's ticks do not carry over. Masks and
+        ' processor counts not listed below leave every box clear.
+        KryptonCheckBox1.Checked = False
+        KryptonCheckBox2.Checked = False
+        KryptonCheckBox3.Checked = False
+        KryptonCheckBox4.Checked = False
+
+        If CPUcount = 2 Then
+            If CPUS = 1 Then
+                KryptonCheckBox1.Checked = True
+            End If
+            If CPUS = 2 Then
+                KryptonCheckBox2.Checked = True
+            End If
+            If CPUS = 3 Then
+                KryptonCheckBox1.Checked = True
+                KryptonCheckBox2.Checked = True
+            End If
+        End If
+        If CPUcount = 3 Then
+            If CPUS = 1 Then
+                KryptonCheckBox1.Checked = True
+            End If
+            If CPUS = 2 Then
+                KryptonCheckBox2.Checked = True
+            End If
+            If CPUS = 3 Then
+                KryptonCheckBox3.Checked = True
+            End If
+            If CPUS = 4 Then
+                KryptonCheckBox1.Checked = True
+                KryptonCheckBox2.Checked = True
+                KryptonCheckBox3.Checked = True
+            End If
+        End If
+        If CPUcount = 4 Then
+            If CPUS = 1 Then
+                KryptonCheckBox1.Checked = True
+            End If
+            If CPUS = 2 Then
+                KryptonCheckBox2.Checked = True
+            End If
+            If CPUS = 3 Then
+                KryptonCheckBox3.Checked = True
+            End If
+            If CPUS = 4 Then
+                KryptonCheckBox4.Checked = True
+            End If
+            If CPUS = 5 Then
+                KryptonCheckBox1.Checked = True
+                KryptonCheckBox2.Checked = True
+                KryptonCheckBox3.Checked = True
+                KryptonCheckBox4.Checked = True
+            End If
+        End If
+    End Sub
+    ''' <summary>
+    ''' Builds an affinity mask where box n stands for bit n (CPU0 = 1, CPU1 = 2, CPU2 = 4, CPU3 =
+    ''' 8). Later checks overwrite earlier ones, so the last matching combination wins. For example,
+    ''' boxes 1 and 3 give 1, then 4, then finally 5.
+    ''' </summary>
+    Private Function CheckboxesCPU()
+        If KryptonCheckBox1.Checked = True Then
+            CheckboxesCPU = 1
+        End If
+        If KryptonCheckBox2.Checked = True Then
+            CheckboxesCPU = 2
+        End If
+        If KryptonCheckBox3.Checked = True Then
+            CheckboxesCPU = 4
+        End If
+        If KryptonCheckBox4.Checked = True Then
+            CheckboxesCPU = 8
+        End If
+        If KryptonCheckBox1.Checked And KryptonCheckBox2.Checked Then
+            CheckboxesCPU = 3
+        End If
+        If KryptonCheckBox1.Checked And KryptonCheckBox3.Checked Then
+            CheckboxesCPU = 5
+        End If
+        If KryptonCheckBox1.Checked And KryptonCheckBox4.Checked Then
+            CheckboxesCPU = 9
+        End If
+        If KryptonCheckBox2.Checked And KryptonCheckBox3.Checked Then
+            CheckboxesCPU = 6
+        End If
+        If KryptonCheckBox2.Checked And KryptonCheckBox4.Checked Then
+            CheckboxesCPU = 10
+        End If
+        If KryptonCheckBox3.Checked And KryptonCheckBox4.Checked Then
+            CheckboxesCPU = 12
+        End If
+        If KryptonCheckBox1.Checked And KryptonCheckBox2.Checked And KryptonCheckBox3.Checked Then
+            CheckboxesCPU = 7
+        End If
+        If KryptonCheckBox1.Checked And KryptonCheckBox2.Checked And KryptonCheckBox4.Checked Then
+            CheckboxesCPU = 11
+        End If
+        If KryptonCheckBox4.Checked And KryptonCheckBox2.Checked And KryptonCheckBox3.Checked Then
+            CheckboxesCPU = 14
+        End If
+        If KryptonCheckBox1.Checked And KryptonCheckBox4.Checked And KryptonCheckBox3.Checked Then
+            CheckboxesCPU = 13
+        End If
+        If KryptonCheckBox1.Checked And KryptonCheckBox2.Checked And KryptonCheckBox3.Checked And _
+                                    KryptonCheckBox4.Checked Then
+            CheckboxesCPU = 15
+        End If
+    End Function
+    ''' <summary>
+    ''' Turns an affinity mask from 1 to 15 into CPU names. For example, 11 = 8 + 2 + 1 gives "CPU0
+    ''' + CPU1 + CPU3". Any other value returns Nothing.
+    ''' </summary>
+    Private Function RENameCPu(ByVal CPUTFind)
+        If CPUTFind = 1 Then
+            Return "CPU0"
+        ElseIf CPUTFind = 2 Then
+            Return "CPU1"
+        ElseIf CPUTFind = 3 Then
+            Return "CPU0 + CPU1"
+        ElseIf CPUTFind = 4 Then
+            Return "CPU2"
+        ElseIf CPUTFind = 5 Then
+            Return "CPU0 + CPU2"
+        ElseIf CPUTFind = 6 Then
+            Return "CPU1 + CPU2"
+        ElseIf CPUTFind = 7 Then
+            Return "CPU0 + CPU1 + CPU2"
+
+        ElseIf CPUTFind = 8 Then
+            Return "CPU3"
+        ElseIf CPUTFind = 9 Then
+            Return "CPU0 + CPU3"
+        ElseIf CPUTFind = 10 Then
+            Return "CPU1 + CPU3"
+        ElseIf CPUTFind = 11 Then
+            Return "CPU0 + CPU1 + CPU3"
+        ElseIf CPUTFind = 12 Then
+            Return "CPU2 + CPU3"
+        ElseIf CPUTFind = 13 Then
+            Return "CPU0 + CPU2 + CPU3"
+        ElseIf CPUTFind = 14 Then
+            Return "CPU1 + CPU2 + CPU3"
+        ElseIf CPUTFind = 15 Then
+            Return "CPU0 + CPU1 + CPU2 + CPU3"
+        End If
+    End Function
+End Class
