@@ -380,7 +380,7 @@ Public Class Dialog1
     ''' Turns an affinity mask from 1 to 15 into CPU names. For example, 11 = 8 + 2 + 1 gives "CPU0
     ''' + CPU1 + CPU3". Any other value returns Nothing.
     ''' </summary>
-    Private Function RENameCPu(ByVal CPUTFind)
+    Public Function RENameCPu(ByVal CPUTFind)
         If CPUTFind = 1 Then
             Return "CPU0"
         ElseIf CPUTFind = 2 Then

@@ -19,6 +19,19 @@ Partial Public Class Main
         Catch : End Try
     End Sub
 
+    ''' <summary>
+    ''' Remove_CPU's mirror for the exclusion list and its Exclude key.
+    ''' </summary>
+    Private Sub Remove_Item()
+        Try
+            Using rk As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzCPUAccelerator\Exclude", True)
+                rk.DeleteValue(ListView1.SelectedItems(0).Text, False)
+            End Using
+            ListView1.SelectedItems(0).Remove()
+            ListView1.Refresh()
+        Catch : End Try
+    End Sub
+
     Private Sub Show_Help() Handles KryptonLinkLabel1.LinkClicked
         Process.Start(Application.StartupPath & "\Help.chm")
     End Sub
@@ -445,14 +458,177 @@ Partial Public Class Main
             MzCPU.Activate_CPU_Manage()
             KryptonLabel6.Text = Commons(3) & " " & Commons(4)
             ' The string "1" or "0" is stored as a DWord. Load_Translation calls this, so every
-            ' language change rewrites it.
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator", "CPU_Manager", "1", Microsoft.Win32.RegistryValueKind.DWord)
+            ' language change rewrites it; at start, before Main_Shown has loaded the options, nothing
+            ' is written, or the translation would overwrite the state that MzCPU_Load reads.
+            If Window_Showed = True Then
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator", "CPU_Manager", "1", Microsoft.Win32.RegistryValueKind.DWord)
+            End If
         Else
             MzCPU.DeActivate_CPU_Manage()
             KryptonLabel6.Text = Commons(3) & " " & Commons(5)
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator", "CPU_Manager", "0", Microsoft.Win32.RegistryValueKind.DWord)
+            If Window_Showed = True Then
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator", "CPU_Manager", "0", Microsoft.Win32.RegistryValueKind.DWord)
+            End If
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' The four groups lie on one spot: the chosen one shows, the other three hide, and only its button
+    ''' stays checked.
+    ''' </summary>
+    Private Sub Show_Group(ByVal Button As KryptonCheckButton)
+        Dim Groups() As KryptonHeaderGroup = {Info, Options, Exclusions, CPUManage}
+        Dim Buttons() As KryptonCheckButton = {KryptonCheckButton1, KryptonCheckButton2, KryptonCheckButton3, KryptonCheckButton4}
+        For i As Integer = 0 To 3
+            Groups(i).Visible = Buttons(i) Is Button
+            Buttons(i).Checked = Buttons(i) Is Button
+        Next
+    End Sub
+
+    Private Sub Show_Info()
+        Show_Group(KryptonCheckButton1)
+    End Sub
+
+    ''' <summary>
+    ''' Reads every option back into the controls. Window_Showed is False while it runs at start, so the
+    ''' handlers that the controls raise don't write back what it sets.
+    ''' </summary>
+    Public Sub Load_Options()
+        Dim Key As String = "HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator"
+        KryptonCheckBox1.Checked = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", Application.ProductName, Nothing) IsNot Nothing
+        KryptonCheckBox2.Checked = My.Computer.Registry.GetValue(Key, "Start_Activated", "0") = "1"
+        KryptonCheckBox3.Checked = My.Computer.Registry.GetValue(Key, "Start_Minimized", "0") = "1"
+        KryptonCheckBox4.Checked = My.Computer.Registry.GetValue(Key, "Start_Updates", "0") = "1"
+        ' High is the tray menu's default when no level is stored yet.
+        Select Case CStr(My.Computer.Registry.GetValue(Key, "Priority_Level", "128"))
+            Case "32768" : KryptonRadioButton1.Checked = True
+            Case "256" : KryptonRadioButton5.Checked = True
+            Case Else : KryptonRadioButton4.Checked = True
+        End Select
+        KryptonRadioButton2.Checked = My.Computer.Registry.GetValue(Key, "Icon_Mz", "0") = "1"
+        KryptonRadioButton3.Checked = Not KryptonRadioButton2.Checked
+        KryptonCheckBox6.Checked = My.Computer.Registry.GetValue(Key, "CPU_Manager", "0") = "1"
+
+        ' The lists are refilled, not added to, so running this again doubles no rows. The third column
+        ' holds the number that Optimize_Code_Tick and CPU_Manager_Tick read.
+        ListView1.Items.Clear()
+        Using rk As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Gartalin Ultimate Tools\MzCPUAccelerator\Exclude")
+            For Each Name As String In rk.GetValueNames()
+                ' p_levels(1) to p_levels(6) name the classes in Dialog1's order, Idle to Realtime.
+                Dim priNo As Integer = rk.GetValue(Name)
+                With ListView1.Items.Add(Name)
+                    .SubItems.Add(p_levels(Array.IndexOf(New Integer() {0, 64, 16384, 32, 32768, 128, 256}, priNo)))
+                    .SubItems.Add(priNo)
+                End With
+            Next
+        End Using
+        ListView2.Items.Clear()
+        Using rk As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Gartalin Ultimate Tools\MzCPUAccelerator\CPUManage")
+            For Each Name As String In rk.GetValueNames()
+                With ListView2.Items.Add(Name)
+                    .SubItems.Add(Dialog1.RENameCPu(rk.GetValue(Name)))
+                    .SubItems.Add(rk.GetValue(Name))
+                End With
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Stores an option as Load_Options reads it, unless Load_Options itself is setting the control.
+    ''' </summary>
+    Private Sub Save_Option(ByVal Name As String, ByVal Value As String)
+        If Window_Showed = True Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator", Name, Value)
+        End If
+    End Sub
+
+    Private Sub Start_Minimized()
+        Save_Option("Start_Minimized", If(KryptonCheckBox3.Checked, "1", "0"))
+    End Sub
+
+    Private Sub Start_Activated()
+        Save_Option("Start_Activated", If(KryptonCheckBox2.Checked, "1", "0"))
+    End Sub
+
+    Private Sub Start_Updates()
+        Save_Option("Start_Updates", If(KryptonCheckBox4.Checked, "1", "0"))
+    End Sub
+
+    Private Sub Start_Windows_StartUp()
+        If Window_Showed = False Then Exit Sub
+        Using rk As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+            If KryptonCheckBox1.Checked = True Then
+                rk.SetValue(Application.ProductName, Application.ExecutablePath)
+            Else
+                rk.DeleteValue(Application.ProductName, False)
+            End If
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The radio that becomes checked sets the class that Optimize_Code_Tick gives the foreground
+    ''' program; the one that loses its check does nothing.
+    ''' </summary>
+    Private Sub Set_Priority(ByVal Radio As KryptonRadioButton, ByVal PriOpt As Integer)
+        If Radio.Checked = True Then
+            MzCPU.PriOpt = PriOpt
+            Save_Option("Priority_Level", PriOpt)
+        End If
+    End Sub
+
+    Private Sub Above_Normal()
+        Set_Priority(KryptonRadioButton1, 32768)
+    End Sub
+
+    Private Sub _High()
+        Set_Priority(KryptonRadioButton4, 128)
+    End Sub
+
+    Private Sub RealTime()
+        Set_Priority(KryptonRadioButton5, 256)
+    End Sub
+
+    ''' <summary>
+    ''' Radios 2 and 3 lie in different containers, so each clears the other. With the program icon the
+    ''' tray shows this form's icon; else Draw_Icon_Tick draws the CPU usage.
+    ''' </summary>
+    Private Sub Show_Mz_Icon()
+        If KryptonRadioButton2.Checked = True Then
+            KryptonRadioButton3.Checked = False
+            MzCPU.Icon_Mz = True
+            MzCPU.NotifyIcon1.Icon = Icon
+            Save_Option("Icon_Mz", "1")
+        End If
+    End Sub
+
+    Private Sub Show_CPU_Usage()
+        If KryptonRadioButton3.Checked = True Then
+            KryptonRadioButton2.Checked = False
+            MzCPU.Icon_Mz = False
+            Save_Option("Icon_Mz", "0")
+        End If
+    End Sub
+
+    Private Sub Color_Changed()
+        Icon_Color = KryptonColorButton1.SelectedColor
+        MzCPU.Change_Brush_Color()
+        ' MzCPU_Load reads the name back with Color.FromName.
+        Save_Option("Icon_Color", Icon_Color.Name)
+    End Sub
+
+    Private Sub Add_exclude()
+        Dialog1.Text = Dlgs_Dlg1(11)
+        Dialog1.ShowDialog()
+    End Sub
+
+    Private Sub Add_CPU()
+        Dialog1.Text = Dlgs_Dlg1(1)
+        Dialog1.ShowDialog()
+    End Sub
+
+    Public Sub Run_New_Process()
+        Dialog2.ShowDialog()
     End Sub
 
 End Class

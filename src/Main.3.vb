@@ -16,6 +16,12 @@ Partial Public Class Main
     Private Sub Handle_Start_Windows_StartUp(ByVal sender As Object, ByVal e As EventArgs) Handles KryptonCheckBox1.CheckedChanged
         Start_Windows_StartUp()
     End Sub
+    Private Sub Handle_Start_Updates(ByVal sender As Object, ByVal e As EventArgs) Handles KryptonCheckBox4.CheckedChanged
+        Start_Updates()
+    End Sub
+    Private Sub Handle_Show_Group(ByVal sender As Object, ByVal e As EventArgs) Handles KryptonCheckButton1.Click, KryptonCheckButton2.Click, KryptonCheckButton3.Click, KryptonCheckButton4.Click
+        Show_Group(sender)
+    End Sub
     ''' <summary>
     ''' A radio button raises CheckedChanged when it becomes checked and again when it loses its
     ''' check to another button.

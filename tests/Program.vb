@@ -1,0 +1,111 @@
+Imports Microsoft.Win32
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program as My.Application does, MzCPU as the main form, on a UI thread of its own, and
+''' hands the tests' steps to that thread, where the forms' default instances live.
+''' </summary>
+Public Module Program
+    Private UI As Control
+    Private UIThread As Thread
+
+    ''' <summary>
+    ''' Starts the program, by default on an empty registry, and waits until MzCPU has loaded.
+    ''' </summary>
+    Public Sub Start(Optional ByVal Fresh As Boolean = True)
+        If Fresh Then Registry.CurrentUser.DeleteSubKeyTree("Software\Gartalin Ultimate Tools", False)
+        Dim Loaded As New ManualResetEvent(False)
+        UIThread = New Thread(Sub()
+                                  UI = New Control()
+                                  UI.CreateControl()
+                                  AddHandler MzCPU.Load, Sub() Loaded.Set()
+                                  Application.Run(MzCPU)
+                              End Sub)
+        UIThread.IsBackground = True
+        UIThread.SetApartmentState(ApartmentState.STA)
+        UIThread.Start()
+        Loaded.WaitOne()
+        Pause(500)
+    End Sub
+
+    ''' <summary>
+    ''' Exits as the toolbar's Exit does and waits for the program to end.
+    ''' </summary>
+    Public Sub Quit()
+        If UIThread Is Nothing OrElse Not UIThread.IsAlive Then Exit Sub
+        OnUI(Sub() MzCPU.Close())
+        UIThread.Join(10000)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the steps on the UI thread. The test's execution context is not handed on, because the
+    ''' forms' default instances belong to the context they were made in.
+    ''' </summary>
+    Public Function OnUI(Of T)(ByVal Steps As Func(Of T)) As T
+        Dim Result As T
+        Using ExecutionContext.SuppressFlow()
+            UI.Invoke(Sub() Result = Steps())
+        End Using
+        Return Result
+    End Function
+
+    Public Sub OnUI(ByVal Steps As Action)
+        OnUI(Function()
+                 Steps()
+                 Return True
+             End Function)
+    End Sub
+
+    ''' <summary>
+    ''' Starts steps that open a modal dialog or message box, without waiting for them to end.
+    ''' </summary>
+    Public Sub Later(ByVal Steps As Action)
+        Using ExecutionContext.SuppressFlow()
+            UI.BeginInvoke(Steps)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Waits for the open message box, presses its button with that text and returns its message.
+    ''' </summary>
+    Public Function Answer(ByVal Button As String) As String
+        For i As Integer = 1 To 100
+            Dim Message As String = OnUI(Function()
+                                             For Each Box As Form In Application.OpenForms
+                                                 If Box.GetType().Name = "MessageBoxForm" Then
+                                                     Box.Controls.OfType(Of Button)().First(Function(b) b.Text = Button).PerformClick()
+                                                     Return Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)
+                                                 End If
+                                             Next
+                                             Return Nothing
+                                         End Function)
+            If Message IsNot Nothing Then Return Message
+            Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("No message box opened.")
+    End Function
+
+    ''' <summary>
+    ''' Lets the program's timers run.
+    ''' </summary>
+    Public Sub Pause(ByVal Milliseconds As Integer)
+        Thread.Sleep(Milliseconds)
+        OnUI(Sub() Application.DoEvents())
+    End Sub
+End Module
+
+''' <summary>
+''' Each test starts the program on an empty registry and exits it afterwards.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Public Sub New()
+        Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Quit()
+    End Sub
+End Class
