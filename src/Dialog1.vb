@@ -378,9 +378,10 @@ Public Class Dialog1
     End Function
     ''' <summary>
     ''' Turns an affinity mask from 1 to 15 into CPU names. For example, 11 = 8 + 2 + 1 gives "CPU0
-    ''' + CPU1 + CPU3". Any other value returns Nothing.
+    ''' + CPU1 + CPU3". Any other value returns Nothing, a String that a list shows empty, so a process
+    ''' whose mask has no name here is still listed.
     ''' </summary>
-    Public Function RENameCPu(ByVal CPUTFind)
+    Public Function RENameCPu(ByVal CPUTFind) As String
         If CPUTFind = 1 Then
             Return "CPU0"
         ElseIf CPUTFind = 2 Then

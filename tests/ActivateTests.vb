@@ -1,16 +1,6 @@
 Public Class ActivateTests
     Inherits ProgramTest
 
-    ''' <summary>
-    ''' Gives an X program the input focus, as a user's click would, and lets Optimize_Code tick.
-    ''' </summary>
-    Private Sub Focus(ByVal Program As Process)
-        Using Search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --sync --onlyvisible --pid " & Program.Id) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Process.Start("xdotool", "windowfocus " & Search.StandardOutput.ReadLine()).WaitForExit()
-        End Using
-        Pause(2500)
-    End Sub
-
     Private Function Class_Of(ByVal Program As Process) As ProcessPriorityClass
         Return Process.GetProcessById(Program.Id).PriorityClass
     End Function
@@ -30,7 +20,7 @@ Public Class ActivateTests
                 Assert.Equal(ProcessPriorityClass.High, Class_Of(B))
 
                 ' An exclusion row's class wins over the chosen level, and is not counted.
-                Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator\Exclude", "xclock", 64)
+                Microsoft.Win32.Registry.SetValue(Key & "\Exclude", "xclock", 64)
                 OnUI(Sub() Main.Load_Options())
                 Focus(A)
                 Assert.Equal(ProcessPriorityClass.Normal, Class_Of(B))
@@ -44,6 +34,22 @@ Public Class ActivateTests
             Finally
                 A.Kill()
                 B.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Exit_Puts_The_Optimized_Program_Back_And_Ends_The_Program()
+        Using A As Process = Process.Start("xclock")
+            Try
+                OnUI(Sub() MzCPU.ActivateToolStripMenuItem.PerformClick())
+                Focus(A)
+                Assert.Equal(ProcessPriorityClass.High, Class_Of(A))
+                OnUI(Sub() Main.ToolStripButton4.PerformClick())
+                Assert.False(Running())
+                Assert.Equal(ProcessPriorityClass.Normal, Class_Of(A))
+            Finally
+                A.Kill()
             End Try
         End Using
     End Sub

@@ -3,22 +3,73 @@ Public Class ExclusionsTests
 
     Private ReadOnly Name As String = Process.GetCurrentProcess().ProcessName
 
-    <Fact>
-    Public Sub Added_Exclusion_Is_Listed_Stored_And_Reloaded_At_Start()
-        OnUI(Sub() Main.KryptonCheckButton3.PerformClick())
+    ''' <summary>
+    ''' Adds this test's own process through Dialog1 in priority mode, with the radio of that index.
+    ''' </summary>
+    Private Sub Add_Exclusion(ByVal Radio As Integer)
         Later(Sub() Main.KryptonButton1.PerformClick())
         Pause(1000)
         OnUI(Sub()
                  Dialog1.ListView1.Items.Cast(Of ListViewItem).First(Function(Row) Row.Text = Name).Selected = True
-                 Dialog1.KryptonRadioButton1.Checked = True
+                 Dialog1.GroupBox1.Controls.OfType(Of ComponentFactory.Krypton.Toolkit.KryptonRadioButton).First(Function(r) r.Name = "KryptonRadioButton" & Radio).Checked = True
              End Sub)
         Later(Sub() Dialog1.KryptonButton3.PerformClick())
+    End Sub
+
+    Private Function Rows() As String()()
+        Return OnUI(Function() Main.ListView1.Items.Cast(Of ListViewItem).Select(Function(Row) Row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(Cell) Cell.Text).ToArray()).ToArray())
+    End Function
+
+    <Fact>
+    Public Sub Added_Exclusion_Is_Listed_Stored_Reloaded_At_Start_And_Removed()
+        OnUI(Sub() Main.KryptonCheckButton3.PerformClick())
+        Add_Exclusion(1)
         Assert.Equal("The process '" & Name & "' has been added to the exclusion list.", Answer("OK"))
         OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
-        Assert.Equal(64, Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator\Exclude", Name, Nothing))
+        Assert.Equal(64, Microsoft.Win32.Registry.GetValue(Key & "\Exclude", Name, Nothing))
 
         Quit()
         Start(Fresh:=False)
-        Assert.Equal({Name, "Idle", "64"}, OnUI(Function() Main.ListView1.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(Cell) Cell.Text).ToArray()))
+        Assert.Equal({New String() {Name, "Idle", "64"}}, Rows())
+        OnUI(Sub()
+                 Main.KryptonCheckButton3.PerformClick()
+                 Main.ListView1.Items(0).Selected = True
+                 Main.KryptonButton2.PerformClick()
+             End Sub)
+        Assert.Empty(Rows())
+        Assert.Null(Microsoft.Win32.Registry.GetValue(Key & "\Exclude", Name, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub A_Listed_Process_Is_Replaced_Only_When_The_Prompt_Is_Confirmed()
+        OnUI(Sub() Main.KryptonCheckButton3.PerformClick())
+        Add_Exclusion(1)
+        Answer("OK")
+        OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
+        Add_Exclusion(5)
+        Assert.Equal("The process '" & Name & "' is already in the list. Do you want to replace it?", Answer("Cancel"))
+        Assert.Equal({New String() {Name, "Idle", "64"}}, Rows())
+        Later(Sub() Dialog1.KryptonButton3.PerformClick())
+        Answer("OK")
+        Answer("OK")
+        OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
+        Assert.Equal({New String() {Name, "High", "128"}}, Rows())
+        Assert.Equal(128, Microsoft.Win32.Registry.GetValue(Key & "\Exclude", Name, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub Remove_With_Nothing_Selected_Changes_Nothing()
+        Microsoft.Win32.Registry.SetValue(Key & "\Exclude", "xclock", 64)
+        Microsoft.Win32.Registry.SetValue(Key & "\CPUManage", "xclock", 1)
+        OnUI(Sub()
+                 Main.Load_Options()
+                 Main.KryptonCheckButton3.PerformClick()
+                 Main.KryptonButton2.PerformClick()
+                 Main.KryptonCheckButton4.PerformClick()
+                 Main.KryptonButton4.PerformClick()
+             End Sub)
+        Assert.Equal(1, OnUI(Function() Main.ListView1.Items.Count + Main.ListView2.Items.Count - 1))
+        Assert.Equal(64, Microsoft.Win32.Registry.GetValue(Key & "\Exclude", "xclock", Nothing))
+        Assert.Equal(1, Microsoft.Win32.Registry.GetValue(Key & "\CPUManage", "xclock", Nothing))
     End Sub
 End Class

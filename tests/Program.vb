@@ -7,6 +7,7 @@ Imports Microsoft.Win32
 ''' hands the tests' steps to that thread, where the forms' default instances live.
 ''' </summary>
 Public Module Program
+    Public Const Key As String = "HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator"
     Private UI As Control
     Private UIThread As Thread
 
@@ -85,6 +86,23 @@ Public Module Program
         Next
         Throw New TimeoutException("No message box opened.")
     End Function
+
+    ''' <summary>
+    ''' Whether the program runs yet: MzCPU's message loop ends when it closes.
+    ''' </summary>
+    Public Function Running() As Boolean
+        Return UIThread.Join(3000) = False
+    End Function
+
+    ''' <summary>
+    ''' Gives an X program the input focus, as a user's click would, and lets Optimize_Code tick.
+    ''' </summary>
+    Public Sub Focus(ByVal Program As Process)
+        Using Search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --sync --onlyvisible --pid " & Program.Id) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Process.Start("xdotool", "windowfocus " & Search.StandardOutput.ReadLine()).WaitForExit()
+        End Using
+        Pause(2500)
+    End Sub
 
     ''' <summary>
     ''' Lets the program's timers run.

@@ -11,6 +11,37 @@ Public Class StartTests
         Assert.Equal("Acceleration is disabled", OnUI(Function() Main.KryptonTextBox1.Text))
         Assert.True(OnUI(Function() Main.Info.Visible And Not Main.Options.Visible))
     End Sub
+
+    <Fact>
+    Public Sub Start_Minimized_Keeps_Main_Hidden_And_Applies_The_Stored_Tray_Icon_Theme_And_Colour()
+        Quit()
+        Microsoft.Win32.Registry.SetValue(Key, "Start_Minimized", "1")
+        Microsoft.Win32.Registry.SetValue(Key, "Icon_Mz", "1")
+        Microsoft.Win32.Registry.SetValue(Key, "Icon_Color", "Green")
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzCPUAccelerator_Theme", "Sparkle - Purple")
+        Start(Fresh:=False)
+        Assert.False(OnUI(Function() Main.Visible))
+        Assert.True(OnUI(Function() MzCPU.Icon_Mz))
+        Assert.Equal(PaletteModeManager.SparklePurple, OnUI(Function() Main.KryptonManager1.GlobalPaletteMode))
+        Assert.Equal(Color.Green, OnUI(Function() Main.Icon_Color))
+        Assert.Equal("Activate", OnUI(Function() MzCPU.ActivateToolStripMenuItem.Text))
+    End Sub
+
+    <Fact>
+    Public Sub A_Second_Start_Ends_At_Once_While_The_First_Runs()
+        Dim Program As New ProcessStartInfo("mono", "MzCPUAccelerator.exe") With {.WorkingDirectory = Application.StartupPath, .UseShellExecute = False}
+        Using First As Process = Process.Start(Program)
+            Try
+                Thread.Sleep(4000)
+                Using Second As Process = Process.Start(Program)
+                    Assert.True(Second.WaitForExit(10000))
+                End Using
+                Assert.False(First.HasExited)
+            Finally
+                First.Kill()
+            End Try
+        End Using
+    End Sub
 End Class
 
 Public Class TabTests
@@ -28,5 +59,22 @@ Public Class TabTests
             Dim Only As String = "0000".Remove(Tab, 1).Insert(Tab, "1")
             Assert.Equal(Only & Only, Shown)
         Next
+    End Sub
+End Class
+
+Public Class InformationTests
+    Inherits ProgramTest
+
+    <Fact>
+    Public Sub Information_Shows_Usage_Each_Second_Count_Manager_Clock_And_Cores()
+        Pause(2500)
+        Dim Usage As Integer = OnUI(Function() Main.CPU_Usage_tmp)
+        Assert.Equal("Total processor usage: " & Usage & "%", OnUI(Function() Main.KryptonLabel3.Text))
+        Assert.Equal(Usage, OnUI(Function() Main.ProgressBar1.Value))
+        Assert.InRange(OnUI(Function() Main.TrackingControl1(1)), 0, 100)
+        Assert.Equal("Total applications accelerated: 0", OnUI(Function() Main.KryptonLabel5.Text))
+        Assert.Equal("CPU manage feature: Disabled", OnUI(Function() Main.KryptonLabel6.Text))
+        Assert.Equal("Processor's clock speed(MHz): " & Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\HARDWARE\DESCRIPTION\System\CentralProcessor\0", "~MHz", "0"), OnUI(Function() Main.KryptonLabel7.Text))
+        Assert.Equal("Number of CPU cores detected: " & Environment.ProcessorCount, OnUI(Function() Main.KryptonLabel8.Text))
     End Sub
 End Class
