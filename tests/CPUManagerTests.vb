@@ -10,15 +10,14 @@ Public Class CPUManagerTests
     ''' boxes of those numbers and presses Add.
     ''' </summary>
     Private Sub Add_Managed(ByVal ParamArray Boxes() As Integer)
-        Later(Sub() Main.KryptonButton3.PerformClick())
-        Pause(1000)
+        Press(Function() Main.KryptonButton3)
         OnUI(Sub()
                  Dialog1.ListView1.Items.Cast(Of ListViewItem).First(Function(Row) Row.Text = Name).Selected = True
                  For Each Box As KryptonCheckBox In Dialog1.GroupBox2.Controls
                      Box.Checked = Boxes.Contains(CInt(Box.Name.Substring(15)))
                  Next
              End Sub)
-        Later(Sub() Dialog1.KryptonButton3.PerformClick())
+        Press(Function() Dialog1.KryptonButton3)
     End Sub
 
     Private Function Rows() As String()()
@@ -75,8 +74,7 @@ Public Class CPUManagerTests
 
             ' With two processors, mask 3 ticks CPU 0 and CPU 1 and leaves the others clear.
             Environment.SetEnvironmentVariable("NUMBER_OF_PROCESSORS", "2")
-            Later(Sub() Main.KryptonButton3.PerformClick())
-            Pause(1000)
+            Press(Function() Main.KryptonButton3)
             Dim Ticked As String = OnUI(Function()
                                             Dim Row As ListViewItem = Dialog1.ListView1.Items.Cast(Of ListViewItem).First(Function(r) r.Text = Name)
                                             Row.SubItems(2).Text = "3"
@@ -98,8 +96,7 @@ Public Class RunProcessTests
     Public Sub Run_New_Process_Starts_The_Chosen_Program()
         Dim Before As Integer = Process.GetProcessesByName("xclock").Length
         OnUI(Sub() Main.KryptonCheckButton4.PerformClick())
-        Later(Sub() Main.KryptonButton5.PerformClick())
-        Pause(1000)
+        Press(Function() Main.KryptonButton5)
         OnUI(Sub()
                  Dialog2.KryptonTextBox1.Text = "/usr/bin/xclock"
                  Dialog2.KryptonButton2.PerformClick()
@@ -115,13 +112,12 @@ Public Class RunProcessTests
     Public Sub Run_New_Process_Refuses_Without_A_CPU()
         Dim Before As Integer = Process.GetProcessesByName("xclock").Length
         Later(Sub() MzCPU.StartNewProcessToolStripMenuItem.PerformClick())
-        Pause(1000)
-        Later(Sub()
-                  Dialog2.KryptonTextBox1.Text = "/usr/bin/xclock"
-                  Dialog2.KryptonCheckBox1.Checked = False
-                  Dialog2.KryptonCheckBox2.Checked = False
-                  Dialog2.KryptonButton2.PerformClick()
-              End Sub)
+        OnUI(Sub()
+                 Dialog2.KryptonTextBox1.Text = "/usr/bin/xclock"
+                 Dialog2.KryptonCheckBox1.Checked = False
+                 Dialog2.KryptonCheckBox2.Checked = False
+             End Sub)
+        Press(Function() Dialog2.KryptonButton2)
         Assert.Equal("Please select at least one CPU.", Answer("OK"))
         Assert.True(OnUI(Function() Dialog2.Visible))
         OnUI(Sub() Dialog2.Close())

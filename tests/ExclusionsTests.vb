@@ -7,13 +7,12 @@ Public Class ExclusionsTests
     ''' Adds this test's own process through Dialog1 in priority mode, with the radio of that index.
     ''' </summary>
     Private Sub Add_Exclusion(ByVal Radio As Integer)
-        Later(Sub() Main.KryptonButton1.PerformClick())
-        Pause(1000)
+        Press(Function() Main.KryptonButton1)
         OnUI(Sub()
                  Dialog1.ListView1.Items.Cast(Of ListViewItem).First(Function(Row) Row.Text = Name).Selected = True
                  Dialog1.GroupBox1.Controls.OfType(Of ComponentFactory.Krypton.Toolkit.KryptonRadioButton).First(Function(r) r.Name = "KryptonRadioButton" & Radio).Checked = True
              End Sub)
-        Later(Sub() Dialog1.KryptonButton3.PerformClick())
+        Press(Function() Dialog1.KryptonButton3)
     End Sub
 
     Private Function Rows() As String()()
@@ -49,7 +48,7 @@ Public Class ExclusionsTests
         Add_Exclusion(5)
         Assert.Equal("The process '" & Name & "' is already in the list. Do you want to replace it?", Answer("Cancel"))
         Assert.Equal({New String() {Name, "Idle", "64"}}, Rows())
-        Later(Sub() Dialog1.KryptonButton3.PerformClick())
+        Press(Function() Dialog1.KryptonButton3)
         Answer("OK")
         Answer("OK")
         OnUI(Sub() Dialog1.KryptonButton2.PerformClick())

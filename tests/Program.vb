@@ -68,6 +68,18 @@ Public Module Program
     End Sub
 
     ''' <summary>
+    ''' Clicks a button that opens a modal dialog or message box, once its form takes clicks again
+    ''' after the last one closed, without waiting for what it opens to close.
+    ''' </summary>
+    Public Sub Press(ByVal Button As Func(Of Button))
+        For i As Integer = 1 To 50
+            If OnUI(Function() Button().CanSelect) Then Exit For
+            Thread.Sleep(100)
+        Next
+        Later(Sub() Button().PerformClick())
+    End Sub
+
+    ''' <summary>
     ''' Waits for the open message box, presses its button with that text and returns its message.
     ''' </summary>
     Public Function Answer(ByVal Button As String) As String

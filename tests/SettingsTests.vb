@@ -52,7 +52,6 @@ Public Class SettingsTests
     <Fact>
     Public Sub About_Shows_The_Version_And_OK_Closes_It()
         Later(Sub() Main.ToolStripButton5.PerformClick())
-        Pause(1000)
         Assert.True(OnUI(Function() About.Visible))
         Assert.Equal("Version " & Application.ProductVersion, OnUI(Function() About.KryptonLabel2.Text))
         OnUI(Sub() About.KryptonButton1.PerformClick())
