@@ -526,9 +526,10 @@ Partial Public Class Main
         ListView2.Items.Clear()
         Using rk As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Gartalin Ultimate Tools\MzCPUAccelerator\CPUManage")
             For Each Name As String In rk.GetValueNames()
+                Dim Mask As Integer = rk.GetValue(Name)
                 With ListView2.Items.Add(Name)
-                    .SubItems.Add(Dialog1.RENameCPu(rk.GetValue(Name)))
-                    .SubItems.Add(rk.GetValue(Name))
+                    .SubItems.Add(Dialog1.RENameCPu(Mask))
+                    .SubItems.Add(Mask)
                 End With
             Next
         End Using

@@ -14,6 +14,8 @@ Public Class ActivateTests
                 Assert.Equal(ProcessPriorityClass.High, Class_Of(A))
                 Assert.EndsWith("(xclock)", OnUI(Function() Main.KryptonTextBox1.Text))
                 Assert.Equal("Total applications accelerated: 1", OnUI(Function() Main.KryptonLabel5.Text))
+                OnUI(Sub() Mouse(MzCPU.NotifyIcon1, "OnMouseMove", 0))
+                Assert.Equal("Gartalin CPU Accelerator (xclock)", OnUI(Function() MzCPU.NotifyIcon1.Text))
 
                 Focus(B)
                 Assert.Equal(ProcessPriorityClass.Normal, Class_Of(A))

@@ -20,10 +20,6 @@ Public Class CPUManagerTests
         Press(Function() Dialog1.KryptonButton3)
     End Sub
 
-    Private Function Rows() As String()()
-        Return OnUI(Function() Main.ListView2.Items.Cast(Of ListViewItem).Select(Function(Row) Row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(Cell) Cell.Text).ToArray()).ToArray())
-    End Function
-
     <Fact>
     Public Sub CPU_Manager_Lists_And_Stores_The_Chosen_CPUs_And_Is_Enabled_Again_At_Start()
         OnUI(Sub()
@@ -35,13 +31,13 @@ Public Class CPUManagerTests
         Add_Managed(1, 2)
         Assert.Equal("The process '" & Name & "' will run on (CPU0 + CPU1) from now on.", Answer("OK"))
         OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
-        Assert.Equal({New String() {Name, "CPU0 + CPU1", "3"}}, Rows())
+        Assert.Equal({New String() {Name, "CPU0 + CPU1", "3"}}, Rows(Function() Main.ListView2))
         Assert.Equal(3, Microsoft.Win32.Registry.GetValue(Key & "\CPUManage", Name, Nothing))
 
         Quit()
         Start(Fresh:=False)
         Assert.True(OnUI(Function() Main.KryptonCheckBox6.Checked And MzCPU.CPU_Manage_Feature))
-        Assert.Equal({New String() {Name, "CPU0 + CPU1", "3"}}, Rows())
+        Assert.Equal({New String() {Name, "CPU0 + CPU1", "3"}}, Rows(Function() Main.ListView2))
 
         OnUI(Sub() MzCPU.DeactivateToolStripMenuItem1.PerformClick())
         Assert.False(OnUI(Function() Main.KryptonCheckBox6.Checked Or MzCPU.CPU_Manager.Enabled))
@@ -50,7 +46,7 @@ Public Class CPUManagerTests
                  Main.ListView2.Items(0).Selected = True
                  Main.KryptonButton4.PerformClick()
              End Sub)
-        Assert.Empty(Rows())
+        Assert.Empty(Rows(Function() Main.ListView2))
         Assert.Null(Microsoft.Win32.Registry.GetValue(Key & "\CPUManage", Name, Nothing))
     End Sub
 
@@ -63,13 +59,13 @@ Public Class CPUManagerTests
             Add_Managed(1, 3)
             Answer("OK")
             OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
-            Assert.Equal({New String() {Name, "CPU0 + CPU2", "5"}}, Rows())
+            Assert.Equal({New String() {Name, "CPU0 + CPU2", "5"}}, Rows(Function() Main.ListView2))
             For Each Choice In {({2, 3, 4}, "CPU1 + CPU2 + CPU3", "14"), ({1, 2, 4}, "CPU0 + CPU1 + CPU3", "11"), ({1, 2, 3, 4}, "CPU0 + CPU1 + CPU2 + CPU3", "15")}
                 Add_Managed(Choice.Item1)
                 Assert.Equal("The process '" & Name & "' is already managed. Do you want to replace it?", Answer("OK"))
                 Answer("OK")
                 OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
-                Assert.Equal({New String() {Name, Choice.Item2, Choice.Item3}}, Rows())
+                Assert.Equal({New String() {Name, Choice.Item2, Choice.Item3}}, Rows(Function() Main.ListView2))
             Next
 
             ' With two processors, mask 3 ticks CPU 0 and CPU 1 and leaves the others clear.

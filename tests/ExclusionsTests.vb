@@ -15,10 +15,6 @@ Public Class ExclusionsTests
         Press(Function() Dialog1.KryptonButton3)
     End Sub
 
-    Private Function Rows() As String()()
-        Return OnUI(Function() Main.ListView1.Items.Cast(Of ListViewItem).Select(Function(Row) Row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(Cell) Cell.Text).ToArray()).ToArray())
-    End Function
-
     <Fact>
     Public Sub Added_Exclusion_Is_Listed_Stored_Reloaded_At_Start_And_Removed()
         OnUI(Sub() Main.KryptonCheckButton3.PerformClick())
@@ -29,13 +25,13 @@ Public Class ExclusionsTests
 
         Quit()
         Start(Fresh:=False)
-        Assert.Equal({New String() {Name, "Idle", "64"}}, Rows())
+        Assert.Equal({New String() {Name, "Idle", "64"}}, Rows(Function() Main.ListView1))
         OnUI(Sub()
                  Main.KryptonCheckButton3.PerformClick()
                  Main.ListView1.Items(0).Selected = True
                  Main.KryptonButton2.PerformClick()
              End Sub)
-        Assert.Empty(Rows())
+        Assert.Empty(Rows(Function() Main.ListView1))
         Assert.Null(Microsoft.Win32.Registry.GetValue(Key & "\Exclude", Name, Nothing))
     End Sub
 
@@ -47,12 +43,12 @@ Public Class ExclusionsTests
         OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
         Add_Exclusion(5)
         Assert.Equal("The process '" & Name & "' is already in the list. Do you want to replace it?", Answer("Cancel"))
-        Assert.Equal({New String() {Name, "Idle", "64"}}, Rows())
+        Assert.Equal({New String() {Name, "Idle", "64"}}, Rows(Function() Main.ListView1))
         Press(Function() Dialog1.KryptonButton3)
         Answer("OK")
         Answer("OK")
         OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
-        Assert.Equal({New String() {Name, "High", "128"}}, Rows())
+        Assert.Equal({New String() {Name, "High", "128"}}, Rows(Function() Main.ListView1))
         Assert.Equal(128, Microsoft.Win32.Registry.GetValue(Key & "\Exclude", Name, Nothing))
     End Sub
 

@@ -100,6 +100,20 @@ Public Module Program
     End Function
 
     ''' <summary>
+    ''' The texts of a list's rows, cell by cell.
+    ''' </summary>
+    Public Function Rows(ByVal List As Func(Of ListView)) As String()()
+        Return OnUI(Function() List().Items.Cast(Of ListViewItem).Select(Function(Row) Row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(Cell) Cell.Text).ToArray()).ToArray())
+    End Function
+
+    ''' <summary>
+    ''' Raises a NotifyIcon event as the user's mouse would.
+    ''' </summary>
+    Public Sub Mouse(ByVal Tray As NotifyIcon, ByVal Method As String, ByVal Clicks As Integer)
+        GetType(NotifyIcon).GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Tray, {New MouseEventArgs(MouseButtons.Left, Clicks, 0, 0, 0)})
+    End Sub
+
+    ''' <summary>
     ''' Whether the program runs yet: MzCPU's message loop ends when it closes.
     ''' </summary>
     Public Function Running() As Boolean

@@ -47,7 +47,7 @@ Public Class TrayTests
         OnUI(Sub() Closed.Close())
         Assert.True(Running())
         Assert.False(OnUI(Function() Closed.Visible))
-        OnUI(Sub() GetType(NotifyIcon).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MzCPU.NotifyIcon1, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)}))
+        OnUI(Sub() Mouse(MzCPU.NotifyIcon1, "OnMouseDoubleClick", 2))
         Pause(500)
         Assert.True(OnUI(Function() Main.Visible))
         Assert.Equal("Acceleration is disabled", OnUI(Function() Main.KryptonTextBox1.Text))
