@@ -95,6 +95,7 @@ Public Class RunProcessTests
         Press(Function() Main.KryptonButton5)
         OnUI(Sub()
                  Dialog2.KryptonTextBox1.Text = "/usr/bin/xclock"
+                 Dialog2.KryptonCheckBox1.Checked = True
                  Dialog2.KryptonButton2.PerformClick()
              End Sub)
         Pause(1000)
@@ -110,8 +111,9 @@ Public Class RunProcessTests
         Later(Sub() MzCPU.StartNewProcessToolStripMenuItem.PerformClick())
         OnUI(Sub()
                  Dialog2.KryptonTextBox1.Text = "/usr/bin/xclock"
-                 Dialog2.KryptonCheckBox1.Checked = False
-                 Dialog2.KryptonCheckBox2.Checked = False
+                 For Each Box As KryptonCheckBox In {Dialog2.KryptonCheckBox1, Dialog2.KryptonCheckBox2, Dialog2.KryptonCheckBox3, Dialog2.KryptonCheckBox4}
+                     Box.Checked = False
+                 Next
              End Sub)
         Press(Function() Dialog2.KryptonButton2)
         Assert.Equal("Please select at least one CPU.", Answer("OK"))

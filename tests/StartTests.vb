@@ -75,6 +75,6 @@ Public Class InformationTests
         Assert.Equal("Total applications accelerated: 0", OnUI(Function() Main.KryptonLabel5.Text))
         Assert.Equal("CPU manage feature: Disabled", OnUI(Function() Main.KryptonLabel6.Text))
         Assert.Equal("Processor's clock speed(MHz): " & Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\HARDWARE\DESCRIPTION\System\CentralProcessor\0", "~MHz", "0"), OnUI(Function() Main.KryptonLabel7.Text))
-        Assert.Equal("Number of CPU cores detected: " & Environment.ProcessorCount, OnUI(Function() Main.KryptonLabel8.Text))
+        Assert.Equal("Number of CPU cores detected: " & Environment.GetEnvironmentVariable("NUMBER_OF_PROCESSORS"), OnUI(Function() Main.KryptonLabel8.Text))
     End Sub
 End Class
