@@ -209,7 +209,10 @@ Public Class KryptonHeaderGroup
     Public Sub BeginInit() Implements ISupportInitialize.BeginInit
     End Sub
 
+    ' Once placed, the panel fills the group below the heading by docking, so that the form's
+    ' scaling, which scales the panel again as the group's child, cannot outgrow the group.
     Public Sub EndInit() Implements ISupportInitialize.EndInit
+        Panel.Dock = DockStyle.Fill
     End Sub
 End Class
 
