@@ -345,7 +345,10 @@ As_Older_Priority:
 
     Private Sub Notify_Hover() Handles NotifyIcon1.MouseMove
         If Mz_Activated = True Then
-            NotifyIcon1.Text = "Gartalin CPU Accelerator (" & Process.GetProcessById(ProcessID).ProcessName & ")"
+            ' As in Timer1_Tick, a failed lookup (a process gone, or pid 0 on Linux) keeps the last text.
+            Try
+                NotifyIcon1.Text = "Gartalin CPU Accelerator (" & Process.GetProcessById(ProcessID).ProcessName & ")"
+            Catch : End Try
         Else
             NotifyIcon1.Text = "Gartalin CPU Accelerator (" & NotifyIconFix & ")"
         End If

@@ -52,4 +52,14 @@ Public Class TrayTests
         Assert.True(OnUI(Function() Main.Visible))
         Assert.Equal("Acceleration is disabled", OnUI(Function() Main.KryptonTextBox1.Text))
     End Sub
+
+    <Fact>
+    Public Sub Hovering_The_Tray_While_No_Program_Has_The_Focus_Leaves_The_Program_Running()
+        OnUI(Sub()
+                 Main.ToolStripButton1.PerformClick()
+                 MzCPU.ProcessID = 0
+                 Mouse(MzCPU.NotifyIcon1, "OnMouseMove", 0)
+             End Sub)
+        Assert.True(Running())
+    End Sub
 End Class
