@@ -196,6 +196,7 @@ Partial Public Class Main
     '---------------------------------------------------------------------------------------------------------------------------------------------
     Public Sub Load_Translation(ByVal Language As String)
         Dim bad_read As Integer = 0
+        Loading = True
 10:
         Try
 
@@ -374,6 +375,7 @@ Partial Public Class Main
             bad_read += 1
             GoTo 10
         End Try
+        Loading = False
     End Sub
 
     Private Sub Main_Load() Handles MyBase.Load
@@ -457,16 +459,16 @@ Partial Public Class Main
         If KryptonCheckBox6.Checked = True Then
             MzCPU.Activate_CPU_Manage()
             KryptonLabel6.Text = Commons(3) & " " & Commons(4)
-            ' The string "1" or "0" is stored as a DWord. Load_Translation calls this, so every
-            ' language change rewrites it; at start, before Main_Shown has loaded the options, nothing
-            ' is written, or the translation would overwrite the state that MzCPU_Load reads.
-            If Window_Showed = True Then
+            ' The string "1" or "0" is stored as a DWord. Load_Translation calls this, but nothing is
+            ' written while it or Load_Options runs, or an unloaded box would overwrite the state that
+            ' MzCPU_Load reads.
+            If Loading = False Then
                 My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator", "CPU_Manager", "1", Microsoft.Win32.RegistryValueKind.DWord)
             End If
         Else
             MzCPU.DeActivate_CPU_Manage()
             KryptonLabel6.Text = Commons(3) & " " & Commons(5)
-            If Window_Showed = True Then
+            If Loading = False Then
                 My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator", "CPU_Manager", "0", Microsoft.Win32.RegistryValueKind.DWord)
             End If
         End If
@@ -491,10 +493,17 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Reads every option back into the controls. Window_Showed is False while it runs at start, so the
-    ''' handlers that the controls raise don't write back what it sets.
+    ''' True while Load_Options or Load_Translation fill the controls, so that the handlers the controls
+    ''' raise don't write back what they set. A choice made from the tray or the Options tab is stored
+    ''' whether or not Main is shown.
+    ''' </summary>
+    Private Loading As Boolean
+
+    ''' <summary>
+    ''' Reads every option back into the controls.
     ''' </summary>
     Public Sub Load_Options()
+        Loading = True
         Dim Key As String = "HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator"
         KryptonCheckBox1.Checked = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", Application.ProductName, Nothing) IsNot Nothing
         KryptonCheckBox2.Checked = My.Computer.Registry.GetValue(Key, "Start_Activated", "0") = "1"
@@ -533,13 +542,14 @@ Partial Public Class Main
                 End With
             Next
         End Using
+        Loading = False
     End Sub
 
     ''' <summary>
     ''' Stores an option as Load_Options reads it, unless Load_Options itself is setting the control.
     ''' </summary>
     Private Sub Save_Option(ByVal Name As String, ByVal Value As String)
-        If Window_Showed = True Then
+        If Loading = False Then
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator", Name, Value)
         End If
     End Sub
@@ -557,7 +567,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub Start_Windows_StartUp()
-        If Window_Showed = False Then Exit Sub
+        If Loading = True Then Exit Sub
         Using rk As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
             If KryptonCheckBox1.Checked = True Then
                 rk.SetValue(Application.ProductName, Application.ExecutablePath)

@@ -48,6 +48,15 @@ Public Class CPUManagerTests
              End Sub)
         Assert.Empty(Rows(Function() Main.ListView2))
         Assert.Null(Microsoft.Win32.Registry.GetValue(Key & "\CPUManage", Name, Nothing))
+
+        ' Enabled from the tray while Main is closed, the manager is enabled again at start.
+        OnUI(Sub()
+                 Main.Close()
+                 MzCPU.ActivateToolStripMenuItem1.PerformClick()
+             End Sub)
+        Quit()
+        Start(Fresh:=False)
+        Assert.True(OnUI(Function() Main.KryptonCheckBox6.Checked And MzCPU.CPU_Manage_Feature))
     End Sub
 
     <Fact>
