@@ -25,7 +25,9 @@ Public Class Dialog1
             For Each radio As Process In Process.GetProcesses
                 ' Reading PriorityClass or MainModule throws for processes this user cannot open.
                 ' The half-built row is then removed, so only fully readable processes are listed.
+                ' A process that exits before its name is read adds no row, so none is removed.
                 Try
+                    myItem = Nothing
                     myItem = ListView1.Items.Add(radio.ProcessName)
                     myItem.SubItems.Add(radio.PriorityClass.ToString)
 
@@ -37,7 +39,7 @@ Public Class Dialog1
 
                     IconCount += 1
                 Catch
-                    myItem.Remove()
+                    If myItem IsNot Nothing Then myItem.Remove()
                 End Try
             Next
         Else
@@ -46,6 +48,7 @@ Public Class Dialog1
 
             For Each checkbox As Process In Process.GetProcesses
                 Try
+                    myItem = Nothing
                     myItem = ListView1.Items.Add(checkbox.ProcessName)
                     myItem.SubItems.Add(RENameCPu(checkbox.ProcessorAffinity.ToInt32))
                     ' This third subitem holds the raw affinity mask. With only two columns it is
@@ -58,7 +61,7 @@ Public Class Dialog1
 
                     IconCount += 1
                 Catch
-                    myItem.Remove()
+                    If myItem IsNot Nothing Then myItem.Remove()
                 End Try
             Next
 
@@ -104,6 +107,7 @@ Public Class Dialog1
 
             For Each radio As Process In Process.GetProcesses
                 Try
+                    myItem = Nothing
                     myItem = ListView1.Items.Add(radio.ProcessName)
                     myItem.SubItems.Add(radio.PriorityClass.ToString)
                     ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
@@ -111,12 +115,13 @@ Public Class Dialog1
                     myItem.ImageIndex = IconCount
                     IconCount += 1
                 Catch
-                    myItem.Remove()
+                    If myItem IsNot Nothing Then myItem.Remove()
                 End Try
             Next
         Else
             For Each checkbox As Process In Process.GetProcesses
                 Try
+                    myItem = Nothing
                     myItem = ListView1.Items.Add(checkbox.ProcessName)
                     myItem.SubItems.Add(RENameCPu(checkbox.ProcessorAffinity.ToInt32))
                     myItem.SubItems.Add(checkbox.ProcessorAffinity.ToInt32)
@@ -125,7 +130,7 @@ Public Class Dialog1
                     myItem.ImageIndex = IconCount
                     IconCount += 1
                 Catch
-                    myItem.Remove()
+                    If myItem IsNot Nothing Then myItem.Remove()
                 End Try
             Next
         End If

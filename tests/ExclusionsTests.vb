@@ -53,6 +53,26 @@ Public Class ExclusionsTests
     End Sub
 
     <Fact>
+    Public Sub Dialog1_Keeps_Listing_A_Running_Program_While_Others_Start_And_Exit()
+        ' A copy of bash, so that its name is its own, starts short-lived processes without end.
+        Dim Copy As String = IO.Path.Combine(IO.Path.GetTempPath(), "refloop")
+        IO.File.Copy("/bin/bash", Copy, True)
+        Using Runner As Process = Process.Start(Copy, "-c ""while :; do /bin/true; done""")
+            Try
+                OnUI(Sub() Main.KryptonCheckButton3.PerformClick())
+                Press(Function() Main.KryptonButton1)
+                For i As Integer = 1 To 20
+                    OnUI(Sub() Dialog1.KryptonButton1.PerformClick())
+                    Assert.Contains(Rows(Function() Dialog1.ListView1), Function(Row) Row(0) = "refloop")
+                Next
+                OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
+            Finally
+                Runner.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Remove_With_Nothing_Selected_Changes_Nothing()
         Microsoft.Win32.Registry.SetValue(Key & "\Exclude", "xclock", 64)
         Microsoft.Win32.Registry.SetValue(Key & "\CPUManage", "xclock", 1)

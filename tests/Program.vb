@@ -31,11 +31,16 @@ Public Module Program
     End Sub
 
     ''' <summary>
-    ''' Exits as the toolbar's Exit does and waits for the program to end.
+    ''' Exits as the toolbar's Exit does and waits for the program to end. The thread's other forms
+    ''' close with it, as they do when the program's process ends, so that no tick of Main's timer
+    ''' makes a new MzCPU meanwhile.
     ''' </summary>
     Public Sub Quit()
         If UIThread Is Nothing OrElse Not UIThread.IsAlive Then Exit Sub
-        OnUI(Sub() MzCPU.Close())
+        OnUI(Sub()
+                 MzCPU.Close()
+                 Application.ExitThread()
+             End Sub)
         UIThread.Join(10000)
     End Sub
 
