@@ -385,7 +385,6 @@ Partial Public Class Main
         ' Translation must load before Show_Info and Timer1 start, because the tick reads Commons
         ' labels that Load_Translation fills.
         Load_Translation(MzCPU._Language_)
-        ' This stays False until Main_Shown has loaded the options.
         Window_Showed = False
         Show_Info()
         Timer1.Start()

@@ -199,8 +199,8 @@ Public Class KryptonHeaderGroup
         Controls.Add(Header)
     End Sub
 
-    ' The panel is sized at once, not by docking, which waits for the designer's ResumeLayout: the
-    ' designers anchor the panel's controls against the size it has when they are placed.
+    ' Until EndInit the panel is sized at once, not by docking, which waits for the designer's
+    ' ResumeLayout: the designers anchor the panel's controls against the size it has when they are placed.
     Protected Overrides Sub OnResize(ByVal e As EventArgs)
         MyBase.OnResize(e)
         Panel.SetBounds(0, Header.Height, Width, Height - Header.Height)
