@@ -279,11 +279,13 @@ As_Older_Priority:
             g.Clear(Color.Transparent)
             ' The x offset of -2 lets up to three digits fit the 16 by 16 bitmap.
             g.DrawString(CStr(Tmp_CPU_Usage), fontToUse, brushToUse, -2, 0)
+            Dim hOldIcon As IntPtr = hIcon
             hIcon = bitmapText.GetHicon()
             NotifyIcon1.Icon = Icon.FromHandle(hIcon)
-            ' Icon.FromHandle does not own the handle created by GetHicon, so the handle is freed
-            ' here. Without this, one icon handle would accumulate on every tick.
-            DestroyIcon(hIcon.ToInt32)
+            ' Icon.FromHandle does not own the handle created by GetHicon, so the previous tick's
+            ' handle is freed here, once the tray holds the new one; the tray reads the current one
+            ' again when its text changes. Without this, one icon handle would accumulate on every tick.
+            DestroyIcon(hOldIcon.ToInt32)
             '-----------------------------------------------------
         End If
     End Sub
@@ -309,6 +311,11 @@ As_Older_Priority:
         Main.ToolStripButton2.Enabled = False
         Main.KryptonTextBox1.Text = Main.Commons(2)
         Optimize_Code.Stop()
+        ' The boosted process gets back its saved class, and is raised again once reactivated.
+        HProc = OpenProcess(PROCESS_SET_INFORMATION, 0, ProcessID)
+        SetPriorityClass(HProc, PriorityPrin)
+        CloseHandle(HProc)
+        ProcessID = 0
     End Sub
 
     Public Sub Activate_CPU_Manage()

@@ -29,6 +29,13 @@ Public Class ActivateTests
                 Assert.Equal(ProcessPriorityClass.Idle, Class_Of(A))
                 Assert.Equal(2, OnUI(Function() MzCPU.Optimized_So_Far))
 
+                ' Deactivated, the raised program gets back its class; reactivated, it is raised again.
+                OnUI(Sub() Main.ToolStripButton2.PerformClick())
+                Assert.Equal(ProcessPriorityClass.Normal, Class_Of(A))
+                OnUI(Sub() Main.ToolStripButton1.PerformClick())
+                Pause(2500)
+                Assert.Equal(ProcessPriorityClass.Idle, Class_Of(A))
+
                 OnUI(Sub() Main.ToolStripButton2.PerformClick())
                 Focus(B)
                 Assert.Equal(ProcessPriorityClass.Normal, Class_Of(B))
