@@ -291,39 +291,30 @@ Public Class Dialog1
                 KryptonCheckBox2.Checked = True
             End If
         End If
+        ' With three or four processors, box n is ticked when bit n of the mask is set, so 5 ticks
+        ' CPU 0 and CPU 2.
         If CPUcount = 3 Then
-            If CPUS = 1 Then
+            If (CPUS And 1) <> 0 Then
                 KryptonCheckBox1.Checked = True
             End If
-            If CPUS = 2 Then
+            If (CPUS And 2) <> 0 Then
                 KryptonCheckBox2.Checked = True
             End If
-            If CPUS = 3 Then
-                KryptonCheckBox3.Checked = True
-            End If
-            If CPUS = 4 Then
-                KryptonCheckBox1.Checked = True
-                KryptonCheckBox2.Checked = True
+            If (CPUS And 4) <> 0 Then
                 KryptonCheckBox3.Checked = True
             End If
         End If
         If CPUcount = 4 Then
-            If CPUS = 1 Then
+            If (CPUS And 1) <> 0 Then
                 KryptonCheckBox1.Checked = True
             End If
-            If CPUS = 2 Then
+            If (CPUS And 2) <> 0 Then
                 KryptonCheckBox2.Checked = True
             End If
-            If CPUS = 3 Then
+            If (CPUS And 4) <> 0 Then
                 KryptonCheckBox3.Checked = True
             End If
-            If CPUS = 4 Then
-                KryptonCheckBox4.Checked = True
-            End If
-            If CPUS = 5 Then
-                KryptonCheckBox1.Checked = True
-                KryptonCheckBox2.Checked = True
-                KryptonCheckBox3.Checked = True
+            If (CPUS And 8) <> 0 Then
                 KryptonCheckBox4.Checked = True
             End If
         End If

@@ -77,17 +77,20 @@ Public Class CPUManagerTests
                 Assert.Equal({New String() {Name, Choice.Item2, Choice.Item3}}, Rows(Function() Main.ListView2))
             Next
 
-            ' With two processors, mask 3 ticks CPU 0 and CPU 1 and leaves the others clear.
-            Environment.SetEnvironmentVariable("NUMBER_OF_PROCESSORS", "2")
-            Press(Function() Main.KryptonButton3)
-            Dim Ticked As String = OnUI(Function()
-                                            Dim Row As ListViewItem = Dialog1.ListView1.Items.Cast(Of ListViewItem).First(Function(r) r.Text = Name)
-                                            Row.SubItems(2).Text = "3"
-                                            Row.Selected = True
-                                            Return String.Concat({Dialog1.KryptonCheckBox1, Dialog1.KryptonCheckBox2, Dialog1.KryptonCheckBox3, Dialog1.KryptonCheckBox4}.Select(Function(Box) If(Box.Checked, "1", "0")))
-                                        End Function)
-            OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
-            Assert.Equal("1100", Ticked)
+            ' A row's mask ticks the boxes of its bits: with two processors 3 is CPU 0 and CPU 1,
+            ' with three 7 is all three, with four 5 is CPU 0 and CPU 2.
+            For Each Machine In {("2", "3", "1100"), ("3", "7", "1110"), ("4", "5", "1010")}
+                Environment.SetEnvironmentVariable("NUMBER_OF_PROCESSORS", Machine.Item1)
+                Press(Function() Main.KryptonButton3)
+                Dim Ticked As String = OnUI(Function()
+                                                Dim Row As ListViewItem = Dialog1.ListView1.Items.Cast(Of ListViewItem).First(Function(r) r.Text = Name)
+                                                Row.SubItems(2).Text = Machine.Item2
+                                                Row.Selected = True
+                                                Return String.Concat({Dialog1.KryptonCheckBox1, Dialog1.KryptonCheckBox2, Dialog1.KryptonCheckBox3, Dialog1.KryptonCheckBox4}.Select(Function(Box) If(Box.Checked, "1", "0")))
+                                            End Function)
+                OnUI(Sub() Dialog1.KryptonButton2.PerformClick())
+                Assert.Equal(Machine.Item3, Ticked)
+            Next
         Finally
             Environment.SetEnvironmentVariable("NUMBER_OF_PROCESSORS", Count)
         End Try
