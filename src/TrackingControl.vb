@@ -50,7 +50,7 @@ Public Class TrackingControl
         End Set
     End Property
 
-    <DefaultValue(2000)>
+    <DefaultValue(100)>
     Public Property Capacity() As Integer
         Get
             Return L.Capacity
@@ -63,10 +63,12 @@ Public Class TrackingControl
                 L.RemoveRange(0, L.Count - value)
             End If
             L.Capacity = value
+            ' Keep must stay below capacity so a full buffer frees room, so it follows a lower one.
+            If _KeepFromClearing >= value Then _KeepFromClearing = value - 1
         End Set
     End Property
 
-    <DefaultValue(2000)>
+    <DefaultValue(0)>
     Public Property KeepFromClearing() As Integer
         Get
             Return _KeepFromClearing
@@ -114,6 +116,7 @@ Public Class TrackingControl
             Return _CellSize
         End Get
         Set(ByVal value As Integer)
+            If value <= 0 Then Throw New ArgumentOutOfRangeException()
             _CellSize = value
             If Pad Mod _CellSize = 0 Then Pad = 0
             Me.Invalidate()

@@ -84,7 +84,12 @@ Public Class TrackingControlTests
         ' Full at five readings, the sixth keeps only the newest two before it.
         Assert.Equal({4.0F, 5.0F, 6.0F}, {Graph(0), Graph(1), Graph(2)})
         Assert.Throws(Of ArgumentOutOfRangeException)(Function() Graph(3))
+        Assert.Throws(Of ArgumentOutOfRangeException)(Sub() Graph.CellSize = 0)
+        ' A capacity at or below KeepFromClearing takes it down too, so a full buffer still frees room.
         Graph.Capacity = 2
         Assert.Equal({5.0F, 6.0F}, {Graph(0), Graph(1)})
+        Graph.AddValue(7)
+        Assert.Equal({6.0F, 7.0F}, {Graph(0), Graph(1)})
+        Assert.Equal(2, Graph.Capacity)
     End Sub
 End Class
