@@ -81,9 +81,11 @@ Public Class Dialog2
             runProcess.StartInfo.WorkingDirectory = newFile.Directory.FullName
             runProcess.Start()
             ' Affinity can only be set once the process has started, so it runs on all cores for a
-            ' moment. Any exception from here up is dropped and the dialog still closes.
+            ' moment. A failure from here up is shown and the dialog stays open.
             runProcess.ProcessorAffinity = affinity
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Main.Text)
+            Exit Sub
         End Try
         Me.Close()
     End Sub

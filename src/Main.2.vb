@@ -68,13 +68,16 @@ Partial Public Class Main
             'Load Languages
             For Each foundFiles In My.Computer.FileSystem.GetFiles( _
                 SaveFolder, FileIO.SearchOption.SearchTopLevelOnly, "*.xml")
-                xmlDoc.Load(foundFiles)
-                ' Only files with exactly one MzUltimateTools/MzCPUAccelerator node are listed.
-                ' The menu text is the file name without ".xml", which Load_Translation turns back
-                ' into the path.
-                If (xmlDoc.SelectNodes("MzUltimateTools/MzCPUAccelerator").Count = 1) Then
-                    LanguageToolStripMenuItem.DropDownItems.Add(My.Computer.FileSystem.GetFileInfo(foundFiles).Name.Replace(".xml", ""))
-                End If
+                ' A file that does not load is skipped, so the files after it are still listed.
+                Try
+                    xmlDoc.Load(foundFiles)
+                    ' Only files with exactly one MzUltimateTools/MzCPUAccelerator node are listed.
+                    ' The menu text is the file name without ".xml", which Load_Translation turns back
+                    ' into the path.
+                    If (xmlDoc.SelectNodes("MzUltimateTools/MzCPUAccelerator").Count = 1) Then
+                        LanguageToolStripMenuItem.DropDownItems.Add(My.Computer.FileSystem.GetFileInfo(foundFiles).Name.Replace(".xml", ""))
+                    End If
+                Catch : End Try
             Next
         Catch : End Try
 
