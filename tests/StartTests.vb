@@ -68,9 +68,10 @@ Public Class InformationTests
     <Fact>
     Public Sub Information_Shows_Usage_Each_Second_Count_Manager_Clock_And_Cores()
         Pause(2500)
-        Dim Usage As Integer = OnUI(Function() Main.CPU_Usage_tmp)
-        Assert.Equal("Total processor usage: " & Usage & "%", OnUI(Function() Main.KryptonLabel3.Text))
-        Assert.Equal(Usage, OnUI(Function() Main.ProgressBar1.Value))
+        ' Read in one step, so that no tick falls between the reading and what shows it.
+        Dim Shown() As Object = OnUI(Function() New Object() {Main.CPU_Usage_tmp, Main.KryptonLabel3.Text, Main.ProgressBar1.Value})
+        Assert.Equal("Total processor usage: " & Shown(0) & "%", Shown(1))
+        Assert.Equal(Shown(0), Shown(2))
         Assert.InRange(OnUI(Function() Main.TrackingControl1(1)), 0, 100)
         Assert.Equal("Total applications accelerated: 0", OnUI(Function() Main.KryptonLabel5.Text))
         Assert.Equal("CPU manage feature: Disabled", OnUI(Function() Main.KryptonLabel6.Text))
