@@ -293,18 +293,7 @@ Public Class Dialog1
         End If
         ' With three or four processors, box n is ticked when bit n of the mask is set, so 5 ticks
         ' CPU 0 and CPU 2.
-        If CPUcount = 3 Then
-            If (CPUS And 1) <> 0 Then
-                KryptonCheckBox1.Checked = True
-            End If
-            If (CPUS And 2) <> 0 Then
-                KryptonCheckBox2.Checked = True
-            End If
-            If (CPUS And 4) <> 0 Then
-                KryptonCheckBox3.Checked = True
-            End If
-        End If
-        If CPUcount = 4 Then
+        If CPUcount = 3 Or CPUcount = 4 Then
             If (CPUS And 1) <> 0 Then
                 KryptonCheckBox1.Checked = True
             End If
