@@ -4,8 +4,8 @@
 ''' </summary>
 Public Class Dialog1
 
-    Dim onoma As String
-    Dim priorr As String
+    Dim Process_Name As String
+    Dim Priority_Name As String
     Dim priNo As Integer
 
     Private Sub Dialog1_Load(ByVal sender As System.Object, _
@@ -22,17 +22,17 @@ Public Class Dialog1
             Panel1.Visible = True
             Panel2.Visible = False
 
-            For Each radio As Process In Process.GetProcesses
+            For Each proc As Process In Process.GetProcesses
                 ' Reading PriorityClass or MainModule throws for processes this user cannot open.
                 ' The half-built row is then removed, so only fully readable processes are listed.
                 ' A process that exits before its name is read adds no row, so none is removed.
                 Try
                     myItem = Nothing
-                    myItem = ListView1.Items.Add(radio.ProcessName)
-                    myItem.SubItems.Add(radio.PriorityClass.ToString)
+                    myItem = ListView1.Items.Add(proc.ProcessName)
+                    myItem.SubItems.Add(proc.PriorityClass.ToString)
 
                     ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
-                                          (radio.MainModule.FileVersionInfo.FileName))
+                                          (proc.MainModule.FileVersionInfo.FileName))
                     ' IconCount only advances after an icon was added, so each row's ImageIndex
                     ' stays aligned with ImageList1 even when rows are skipped.
                     myItem.ImageIndex = IconCount
@@ -46,17 +46,17 @@ Public Class Dialog1
             Panel1.Visible = False
             Panel2.Visible = True
 
-            For Each checkbox As Process In Process.GetProcesses
+            For Each proc As Process In Process.GetProcesses
                 Try
                     myItem = Nothing
-                    myItem = ListView1.Items.Add(checkbox.ProcessName)
-                    myItem.SubItems.Add(RENameCPu(checkbox.ProcessorAffinity.ToInt32))
+                    myItem = ListView1.Items.Add(proc.ProcessName)
+                    myItem.SubItems.Add(CPU_Names(proc.ProcessorAffinity.ToInt32))
                     ' This third subitem holds the raw affinity mask. With only two columns it is
-                    ' never shown, but CPU123 reads it back from SubItems(2).
-                    myItem.SubItems.Add(checkbox.ProcessorAffinity.ToInt32)
+                    ' never shown, but Check_CPU_Boxes reads it back from SubItems(2).
+                    myItem.SubItems.Add(proc.ProcessorAffinity.ToInt32)
 
                     ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
-                                          (checkbox.MainModule.FileVersionInfo.FileName))
+                                          (proc.MainModule.FileVersionInfo.FileName))
                     myItem.ImageIndex = IconCount
 
                     IconCount += 1
@@ -105,13 +105,13 @@ Public Class Dialog1
 
         If Panel1.Visible = True Then
 
-            For Each radio As Process In Process.GetProcesses
+            For Each proc As Process In Process.GetProcesses
                 Try
                     myItem = Nothing
-                    myItem = ListView1.Items.Add(radio.ProcessName)
-                    myItem.SubItems.Add(radio.PriorityClass.ToString)
+                    myItem = ListView1.Items.Add(proc.ProcessName)
+                    myItem.SubItems.Add(proc.PriorityClass.ToString)
                     ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
-                                          (radio.MainModule.FileVersionInfo.FileName))
+                                          (proc.MainModule.FileVersionInfo.FileName))
                     myItem.ImageIndex = IconCount
                     IconCount += 1
                 Catch
@@ -119,14 +119,14 @@ Public Class Dialog1
                 End Try
             Next
         Else
-            For Each checkbox As Process In Process.GetProcesses
+            For Each proc As Process In Process.GetProcesses
                 Try
                     myItem = Nothing
-                    myItem = ListView1.Items.Add(checkbox.ProcessName)
-                    myItem.SubItems.Add(RENameCPu(checkbox.ProcessorAffinity.ToInt32))
-                    myItem.SubItems.Add(checkbox.ProcessorAffinity.ToInt32)
+                    myItem = ListView1.Items.Add(proc.ProcessName)
+                    myItem.SubItems.Add(CPU_Names(proc.ProcessorAffinity.ToInt32))
+                    myItem.SubItems.Add(proc.ProcessorAffinity.ToInt32)
                     ImageList1.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon _
-                                          (checkbox.MainModule.FileVersionInfo.FileName))
+                                          (proc.MainModule.FileVersionInfo.FileName))
                     myItem.ImageIndex = IconCount
                     IconCount += 1
                 Catch
@@ -138,25 +138,25 @@ Public Class Dialog1
     End Sub
     ''' <summary>
     ''' On deselection SelectedItems is empty, so index 0 throws. The empty Catch ignores it, and
-    ''' onoma keeps the last selected name.
+    ''' Process_Name keeps the last selected name.
     ''' </summary>
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles ListView1.SelectedIndexChanged
         If Panel1.Visible = True Then
             Try
-                onoma = ListView1.SelectedItems(0).Text
+                Process_Name = ListView1.SelectedItems(0).Text
                 priority_Radio()
             Catch
             End Try
         Else
             Try
-                onoma = ListView1.SelectedItems(0).Text
-                CPU123()
+                Process_Name = ListView1.SelectedItems(0).Text
+                Check_CPU_Boxes()
             Catch
             End Try
         End If
     End Sub
-    Private Sub Button1_Click() Handles KryptonButton3.Click
+    Private Sub Add_Process() Handles KryptonButton3.Click
         If Panel1.Visible = True Then
             If ListView1.SelectedItems.Count = 0 OrElse ListView1.SelectedItems(0).Text = "" Then
                 Exit Sub
@@ -169,35 +169,35 @@ Public Class Dialog1
                 MsgBox(Main.Dlgs_Dlg1(4), vbInformation, "Gartalin CPU Accelerator")
                 Exit Sub
             End If
-            Dim prosthiki As ListViewItem
-            Dim prosthiki1 As ListViewItem
+            Dim New_Item As ListViewItem
+            Dim Listed_Item As ListViewItem
 
             ' Only one entry per name is kept. Cancel leaves the old entry untouched, while OK
             ' removes it before the new one is added.
-            For Each prosthiki1 In Main.ListView1.Items
-                If prosthiki1.Text = onoma Then
-                    If MessageBox.Show(Main.Dlgs_Dlg1(5) & " '" & onoma & "' " & _
+            For Each Listed_Item In Main.ListView1.Items
+                If Listed_Item.Text = Process_Name Then
+                    If MessageBox.Show(Main.Dlgs_Dlg1(5) & " '" & Process_Name & "' " & _
                                        Main.Dlgs_Dlg1(8), Me.Text, _
                        MessageBoxButtons.OKCancel, MessageBoxIcon.Information) = _
                        Windows.Forms.DialogResult.Cancel Then
                         Exit Sub
                     End If
-                    prosthiki1.Remove()
+                    Listed_Item.Remove()
                 End If
             Next
             ' Re-read the radios here, since the user may have changed them after selecting the
             ' row.
             priority_Radio()
-            prosthiki = Main.ListView1.Items.Add(onoma)
-            prosthiki.SubItems.Add(priorr)
-            prosthiki.SubItems.Add(priNo)
+            New_Item = Main.ListView1.Items.Add(Process_Name)
+            New_Item.SubItems.Add(Priority_Name)
+            New_Item.SubItems.Add(priNo)
 
             ' The value name is the process name, so adding the same process again overwrites its
             ' stored priority.
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator\Exclude", _
-            onoma, priNo)
+            Process_Name, priNo)
 
-            MsgBox(Main.Dlgs_Dlg1(5) & " '" & onoma & "' " & Main.Dlgs_Dlg1(9), _
+            MsgBox(Main.Dlgs_Dlg1(5) & " '" & Process_Name & "' " & Main.Dlgs_Dlg1(9), _
             vbInformation, "Gartalin CPU Accelerator")
         Else
             If ListView1.SelectedItems.Count = 0 OrElse ListView1.SelectedItems(0).Text = "" Then
@@ -212,29 +212,29 @@ Public Class Dialog1
                 MsgBox(Main.Dlgs_Dlg2, vbCritical, "Gartalin CPU Accelerator")
                 Exit Sub
             End If
-            Dim prosthiki As ListViewItem
-            Dim prosthiki1 As ListViewItem
-            For Each prosthiki1 In Main.ListView2.Items
-                If prosthiki1.Text = onoma Then
-                    If MessageBox.Show(Main.Dlgs_Dlg1(5) & " '" & onoma & "' " & _
+            Dim New_Item As ListViewItem
+            Dim Listed_Item As ListViewItem
+            For Each Listed_Item In Main.ListView2.Items
+                If Listed_Item.Text = Process_Name Then
+                    If MessageBox.Show(Main.Dlgs_Dlg1(5) & " '" & Process_Name & "' " & _
                                        Main.Dlgs_Dlg1(3), "Gartalin CPU Accelerator", _
                        MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.Cancel Then
                         Exit Sub
                     End If
-                    prosthiki1.Remove()
+                    Listed_Item.Remove()
                 End If
             Next
 
-            prosthiki = Main.ListView2.Items.Add(onoma)
-            prosthiki.SubItems.Add(RENameCPu(CheckboxesCPU))
-            prosthiki.SubItems.Add(CheckboxesCPU)
+            New_Item = Main.ListView2.Items.Add(Process_Name)
+            New_Item.SubItems.Add(CPU_Names(CheckboxesCPU))
+            New_Item.SubItems.Add(CheckboxesCPU)
 
             ' The affinity mask is stored under the process name. For example, CPU0 plus CPU2
             ' gives 5.
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzCPUAccelerator\CPUManage", _
-                 onoma, CheckboxesCPU)
+                 Process_Name, CheckboxesCPU)
 
-            MsgBox(Main.Dlgs_Dlg1(5) & " '" & onoma & "' " & Main.Dlgs_Dlg1(6) & " (" & RENameCPu(CheckboxesCPU) & _
+            MsgBox(Main.Dlgs_Dlg1(5) & " '" & Process_Name & "' " & Main.Dlgs_Dlg1(6) & " (" & CPU_Names(CheckboxesCPU) & _
                     ") " & Main.Dlgs_Dlg1(10), vbOKOnly, "Process added successfully")
 
         End If
@@ -246,29 +246,29 @@ Public Class Dialog1
     ''' </summary>
     Private Sub priority_Radio()
         If KryptonRadioButton1.Checked = True Then
-            priorr = KryptonRadioButton1.Text
+            Priority_Name = KryptonRadioButton1.Text
             priNo = 64
         ElseIf KryptonRadioButton2.Checked = True Then
-            priorr = KryptonRadioButton2.Text
+            Priority_Name = KryptonRadioButton2.Text
             priNo = 16384
         ElseIf KryptonRadioButton3.Checked = True Then
-            priorr = KryptonRadioButton3.Text
+            Priority_Name = KryptonRadioButton3.Text
             priNo = 32
         ElseIf KryptonRadioButton4.Checked = True Then
-            priorr = KryptonRadioButton4.Text
+            Priority_Name = KryptonRadioButton4.Text
             priNo = 32768
         ElseIf KryptonRadioButton5.Checked = True Then
-            priorr = KryptonRadioButton5.Text
+            Priority_Name = KryptonRadioButton5.Text
             priNo = 128
         ElseIf KryptonRadioButton6.Checked = True Then
-            priorr = KryptonRadioButton6.Text
+            Priority_Name = KryptonRadioButton6.Text
             priNo = 256
         End If
     End Sub
     ''' <summary>
     ''' Sets the boxes from the stored mask of the selected row.
     ''' </summary>
-    Private Sub CPU123()
+    Private Sub Check_CPU_Boxes()
         Dim CPUS As Integer = ListView1.SelectedItems(0).SubItems(2).Text
         Dim CPUcount As Integer = Environment.GetEnvironmentVariable("NUMBER_OF_PROCESSORS")
 
@@ -366,37 +366,37 @@ Public Class Dialog1
     ''' + CPU1 + CPU3". Any other value returns Nothing, a String that a list shows empty, so a process
     ''' whose mask has no name here is still listed.
     ''' </summary>
-    Public Function RENameCPu(ByVal CPUTFind) As String
-        If CPUTFind = 1 Then
+    Public Function CPU_Names(ByVal Mask) As String
+        If Mask = 1 Then
             Return "CPU0"
-        ElseIf CPUTFind = 2 Then
+        ElseIf Mask = 2 Then
             Return "CPU1"
-        ElseIf CPUTFind = 3 Then
+        ElseIf Mask = 3 Then
             Return "CPU0 + CPU1"
-        ElseIf CPUTFind = 4 Then
+        ElseIf Mask = 4 Then
             Return "CPU2"
-        ElseIf CPUTFind = 5 Then
+        ElseIf Mask = 5 Then
             Return "CPU0 + CPU2"
-        ElseIf CPUTFind = 6 Then
+        ElseIf Mask = 6 Then
             Return "CPU1 + CPU2"
-        ElseIf CPUTFind = 7 Then
+        ElseIf Mask = 7 Then
             Return "CPU0 + CPU1 + CPU2"
 
-        ElseIf CPUTFind = 8 Then
+        ElseIf Mask = 8 Then
             Return "CPU3"
-        ElseIf CPUTFind = 9 Then
+        ElseIf Mask = 9 Then
             Return "CPU0 + CPU3"
-        ElseIf CPUTFind = 10 Then
+        ElseIf Mask = 10 Then
             Return "CPU1 + CPU3"
-        ElseIf CPUTFind = 11 Then
+        ElseIf Mask = 11 Then
             Return "CPU0 + CPU1 + CPU3"
-        ElseIf CPUTFind = 12 Then
+        ElseIf Mask = 12 Then
             Return "CPU2 + CPU3"
-        ElseIf CPUTFind = 13 Then
+        ElseIf Mask = 13 Then
             Return "CPU0 + CPU2 + CPU3"
-        ElseIf CPUTFind = 14 Then
+        ElseIf Mask = 14 Then
             Return "CPU1 + CPU2 + CPU3"
-        ElseIf CPUTFind = 15 Then
+        ElseIf Mask = 15 Then
             Return "CPU0 + CPU1 + CPU2 + CPU3"
         End If
     End Function
