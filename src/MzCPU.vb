@@ -15,7 +15,7 @@ Public Class MzCPU
     Public Declare Function EmptyWorkingSet Lib "psapi.dll" (ByVal hProcess As Integer) As Integer
     Private Const PROCESS_SET_INFORMATION As Integer = &H200
     '-----------------------------------------------------------------------------
-    Private PareProc As Integer, ToID As Integer, Hwnd As Integer, HProc As Integer, PriorityPrin As Integer, Boosted_Apps As Integer
+    Private Foreground_Window As Integer, Foreground_ID As Integer, Hwnd As Integer, HProc As Integer, Saved_Priority As Integer, Boosted_Apps As Integer
     ''' <summary>
     ''' ProcessID is the process currently boosted and PriOpt the priority class given to it when no
     ''' per-program rule matches.
@@ -29,7 +29,7 @@ Public Class MzCPU
     Private Tmp_CPU_Usage As Integer
     Public Optimized_So_Far As Integer
     Public Mz_Activated As Boolean, Icon_Mz As Boolean, CPU_Manage_Feature As Boolean
-    Private TMP_IconVar As Boolean = False
+    Private Status_Icon_Shown As Boolean = False
     '-----------Language Support System---------------------
     Public _Language_ As String
     '------------------------------------------------------------------
@@ -192,7 +192,7 @@ Public Class MzCPU
             ' On exit the foreground process gets back the priority class it had before it was
             ' boosted.
             Dim hProcessClose As Integer = OpenProcess(PROCESS_SET_INFORMATION, 0, ProcessID)
-            SetPriorityClass(hProcessClose, PriorityPrin)
+            SetPriorityClass(hProcessClose, Saved_Priority)
             CloseHandle(hProcessClose)
         Catch
         End Try
@@ -200,16 +200,16 @@ Public Class MzCPU
 
     Private Sub Optimize_Code_Tick() Handles Optimize_Code.Tick
         Try
-            PareProc = GetForegroundWindow()
-            GetWindowThreadProcessId(PareProc, ToID)
+            Foreground_Window = GetForegroundWindow()
+            GetWindowThreadProcessId(Foreground_Window, Foreground_ID)
 
             ' Work is done only when the foreground process changes. The old process must be
             ' restored before ProcessID is overwritten on the lines below, or its original class
             ' is lost.
-            If ToID <> ProcessID Then
+            If Foreground_ID <> ProcessID Then
                 '-------------Restore to normal_Priority------------------------------
                 HProc = OpenProcess(PROCESS_SET_INFORMATION, 0, ProcessID)
-                SetPriorityClass(HProc, PriorityPrin)
+                SetPriorityClass(HProc, Saved_Priority)
                 CloseHandle(HProc)
                 '--------------------------------------------------------------------
                 Hwnd = GetForegroundWindow()
@@ -218,7 +218,7 @@ Public Class MzCPU
                 ' The original class is read before any SetPriorityClass call so it can be
                 ' restored later. ProcessPriorityClass values equal the Win32 constants, so the
                 ' Integer can be passed straight back.
-                PriorityPrin = Process.GetProcessById(ProcessID).PriorityClass
+                Saved_Priority = Process.GetProcessById(ProcessID).PriorityClass
                 '----------Priority handler--------------------------------------------------
                 For Each item As ListViewItem In Main.ListView1.Items
                     ' A per-program rule in ListView1 takes precedence over PriOpt. Column 2 holds
@@ -246,11 +246,11 @@ As_Older_Priority:
 
 
     Private Sub Draw_Icon_Tick() Handles Draw_Icon.Tick
-        ' TMP_IconVar records that a status icon replaced the application icon, so the application
-        ' icon is set again only once when returning to that mode.
+        ' Status_Icon_Shown records that a status icon replaced the application icon, so the
+        ' application icon is set again only once when returning to that mode.
         If Mz_Activated = False Then
             NotifyIcon1.Icon = My.Resources.dsbld
-            TMP_IconVar = True
+            Status_Icon_Shown = True
             Exit Sub
         End If
         '------------------------------------------------------------------------
@@ -263,14 +263,14 @@ As_Older_Priority:
         '----------------------------------------------------------------------------------
         If Tmp_CPU_Usage > 90 Then
             NotifyIcon1.Icon = My.Resources.alert
-            TMP_IconVar = True
+            Status_Icon_Shown = True
             Exit Sub
         End If
         '----------------------------------------------------------------------------------
         If Icon_Mz = True Then
-            If TMP_IconVar = True Then
+            If Status_Icon_Shown = True Then
                 NotifyIcon1.Icon = Main.Icon
-                TMP_IconVar = False
+                Status_Icon_Shown = False
             End If
 
             Exit Sub
@@ -313,7 +313,7 @@ As_Older_Priority:
         Optimize_Code.Stop()
         ' The boosted process gets back its saved class, and is raised again once reactivated.
         HProc = OpenProcess(PROCESS_SET_INFORMATION, 0, ProcessID)
-        SetPriorityClass(HProc, PriorityPrin)
+        SetPriorityClass(HProc, Saved_Priority)
         CloseHandle(HProc)
         ProcessID = 0
     End Sub
