@@ -66,11 +66,8 @@ Partial Public Class Main
     Private Sub Handle_Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         Timer1_Tick()
     End Sub
-    ''' <summary>
-    ''' Despite the name, this runs on the split button's DropDownOpening, not on a context menu.
-    ''' </summary>
-    Private Sub Handle_ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripSplitButton1.DropDownOpening
-        ContextMenuStrip1_Opening()
+    Private Sub Handle_ToolStripSplitButton1_DropDownOpening(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripSplitButton1.DropDownOpening
+        ToolStripSplitButton1_DropDownOpening()
     End Sub
     Private Sub Handle_ToolStripSplitButton1_ButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripSplitButton1.ButtonClick
         ToolStripSplitButton1_ButtonClick()
@@ -83,8 +80,8 @@ Partial Public Class Main
         ' sender is always that menu item.
         Change_Theme(CType(sender, ToolStripMenuItem), e)
     End Sub
-    Private Sub Handle_LanToolStripMenuItem_Click(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs) Handles LanguageToolStripMenuItem.DropDownItemClicked
+    Private Sub Handle_Change_Language(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs) Handles LanguageToolStripMenuItem.DropDownItemClicked
         ' The cast holds because the only sender is LanguageToolStripMenuItem.
-        LanToolStripMenuItem_Click(CType(sender, ToolStripMenuItem), e)
+        Change_Language(CType(sender, ToolStripMenuItem), e)
     End Sub
 End Class
