@@ -12,7 +12,7 @@ Public Class TrackingControl
     Private Pad As Integer
     Private GridPen As Pen
     Private GraphPen As Pen
-    Private L As New List(Of Single)(DefaultCapacity)
+    Private Readings As New List(Of Single)(DefaultCapacity)
     Private _KeepFromClearing As Integer
 
     Public Sub New()
@@ -26,13 +26,13 @@ Public Class TrackingControl
     Public Sub AddValue(ByVal Value As Single)
         ' Readings outside Minimum to Maximum are rejected, so the line stays inside the control.
         If Value < _Minimum OrElse Value > _Maximum Then Throw New ArgumentException
-        If L.Count = L.Capacity Then
+        If Readings.Count = Readings.Capacity Then
             ' When full, the oldest readings are dropped so only the newest KeepFromClearing
             ' remain. For example, capacity 100 and keep 60 removes 40. With keep 0 the whole list
             ' is cleared.
-            L.RemoveRange(0, L.Count - _KeepFromClearing)
+            Readings.RemoveRange(0, Readings.Count - _KeepFromClearing)
         End If
-        L.Add(Value)
+        Readings.Add(Value)
         ' Vertical grid lines move one pixel left per reading and wrap every CellSize, so the grid
         ' scrolls with the graph.
         Pad += 1
@@ -42,10 +42,10 @@ Public Class TrackingControl
 
     Default Public Property [Value](ByVal Index As Integer) As Single
         Get
-            Return L(Index)
+            Return Readings(Index)
         End Get
         Set(ByVal value As Single)
-            L(Index) = value
+            Readings(Index) = value
             Me.Invalidate()
         End Set
     End Property
@@ -53,16 +53,16 @@ Public Class TrackingControl
     <DefaultValue(100)>
     Public Property Capacity() As Integer
         Get
-            Return L.Capacity
+            Return Readings.Capacity
         End Get
         Set(ByVal value As Integer)
             If value <= 0 Then Throw New ArgumentOutOfRangeException()
-            If L.Capacity = value Then Exit Property
+            If Readings.Capacity = value Then Exit Property
             ' Oldest readings are trimmed first, because List.Capacity cannot be set below Count.
-            If L.Capacity >= value AndAlso value <= L.Count Then
-                L.RemoveRange(0, L.Count - value)
+            If Readings.Capacity >= value AndAlso value <= Readings.Count Then
+                Readings.RemoveRange(0, Readings.Count - value)
             End If
-            L.Capacity = value
+            Readings.Capacity = value
             ' Keep must stay below capacity so a full buffer frees room, so it follows a lower one.
             If _KeepFromClearing >= value Then _KeepFromClearing = value - 1
         End Set
@@ -78,7 +78,7 @@ Public Class TrackingControl
             If value < 0 Then Throw New ArgumentOutOfRangeException()
             ' Keep must stay below capacity so a full buffer frees room. In design mode an
             ' out-of-range value is ignored instead of thrown.
-            If value >= L.Capacity Then
+            If value >= Readings.Capacity Then
                 If Not Me.DesignMode Then Throw New ArgumentOutOfRangeException()
             Else
                 _KeepFromClearing = value
@@ -148,8 +148,8 @@ Public Class TrackingControl
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim g As Graphics = e.Graphics
         
-        Dim X1, Y2 As Integer
-        Dim Y1 As Single
+        Dim FirstX, LastX As Integer
+        Dim YScale As Single
         Dim W As Integer = Me.Width
         Dim H As Integer = Me.Height
         
@@ -161,15 +161,15 @@ Public Class TrackingControl
         Next
 
         ' The newest reading lands at the right edge. For example, width 200 with 50 readings
-        ' gives X1 = 150.
-        X1 = W - L.Count
-        Y2 = W - 2
+        ' gives FirstX = 150.
+        FirstX = W - Readings.Count
+        LastX = W - 2
         ' Pixels per unit. For example, height 150 over the range 0 to 100 gives 1.5.
-        Y1 = H / (_Maximum - _Minimum)
+        YScale = H / (_Maximum - _Minimum)
 
         ' Readings left of the control's edge are skipped.
-        For i As Integer = Math.Max(X1, 0) To Y2
-            g.DrawLine(GraphPen, CSng(i), H - (L(i - X1) - _Minimum) * Y1, CSng(i + 1), H - (L(i - X1 + 1) - _Minimum) * Y1)
+        For i As Integer = Math.Max(FirstX, 0) To LastX
+            g.DrawLine(GraphPen, CSng(i), H - (Readings(i - FirstX) - _Minimum) * YScale, CSng(i + 1), H - (Readings(i - FirstX + 1) - _Minimum) * YScale)
         Next
 
         MyBase.OnPaint(e)
