@@ -241,28 +241,27 @@ Public Class Dialog1
     End Sub
 
     ''' <summary>
-    ''' The numbers equal the ProcessPriorityClass values: Idle 64, BelowNormal 16384, Normal 32,
-    ''' AboveNormal 32768, High 128, RealTime 256.
+    ''' Reads the checked radio's text and priority class.
     ''' </summary>
     Private Sub priority_Radio()
         If KryptonRadioButton1.Checked = True Then
             Priority_Name = KryptonRadioButton1.Text
-            priNo = 64
+            priNo = ProcessPriorityClass.Idle
         ElseIf KryptonRadioButton2.Checked = True Then
             Priority_Name = KryptonRadioButton2.Text
-            priNo = 16384
+            priNo = ProcessPriorityClass.BelowNormal
         ElseIf KryptonRadioButton3.Checked = True Then
             Priority_Name = KryptonRadioButton3.Text
-            priNo = 32
+            priNo = ProcessPriorityClass.Normal
         ElseIf KryptonRadioButton4.Checked = True Then
             Priority_Name = KryptonRadioButton4.Text
-            priNo = 32768
+            priNo = ProcessPriorityClass.AboveNormal
         ElseIf KryptonRadioButton5.Checked = True Then
             Priority_Name = KryptonRadioButton5.Text
-            priNo = 128
+            priNo = ProcessPriorityClass.High
         ElseIf KryptonRadioButton6.Checked = True Then
             Priority_Name = KryptonRadioButton6.Text
-            priNo = 256
+            priNo = ProcessPriorityClass.RealTime
         End If
     End Sub
     ''' <summary>

@@ -50,13 +50,12 @@ Public Class MzCPU
     End Sub
 
     Private Sub ContextMenuStrip1_Opening() Handles ContextMenuStrip1.Opening
-        ' PriOpt holds Win32 priority class values: 32768 is Above Normal and 256 is Realtime. Any
-        ' other value is shown as High.
-        If PriOpt = 32768 Then
+        ' PriOpt holds a priority class: any other than Above Normal and Realtime is shown as High.
+        If PriOpt = ProcessPriorityClass.AboveNormal Then
             AboveNormalToolStripMenuItem.Checked = True
             RealtimeToolStripMenuItem.Checked = False
             HighToolStripMenuItem.Checked = False
-        ElseIf PriOpt = 256 Then
+        ElseIf PriOpt = ProcessPriorityClass.RealTime Then
             RealtimeToolStripMenuItem.Checked = True
             AboveNormalToolStripMenuItem.Checked = False
             HighToolStripMenuItem.Checked = False
