@@ -93,8 +93,7 @@ Public Class Dialog2
     ''' The chosen path reaches the text box only through this handler.
     ''' </summary>
     Private Sub OpenFileDialog1_FileOk() Handles OpenFileDialog1.FileOk
-        Dim Path As String = OpenFileDialog1.FileName
-        KryptonTextBox1.Text = Path
+        KryptonTextBox1.Text = OpenFileDialog1.FileName
     End Sub
     ''' <summary>
     ''' Processor counts above 4 match no branch, which leaves all four boxes unchecked and enabled.

@@ -76,12 +76,9 @@ Partial Public Class Main
         CheckForUpdatesToolStripMenuItem_Click()
     End Sub
     Private Sub Handle_Change_Theme(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ThemeToolStripMenuItem.DropDownItemClicked
-        ' The cast holds because this handler listens only to ThemeToolStripMenuItem, so the
-        ' sender is always that menu item.
-        Change_Theme(CType(sender, ToolStripMenuItem), e)
+        Change_Theme(sender, e)
     End Sub
     Private Sub Handle_Change_Language(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs) Handles LanguageToolStripMenuItem.DropDownItemClicked
-        ' The cast holds because the only sender is LanguageToolStripMenuItem.
-        Change_Language(CType(sender, ToolStripMenuItem), e)
+        Change_Language(sender, e)
     End Sub
 End Class

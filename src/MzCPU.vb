@@ -381,7 +381,7 @@ ATTEMPT_PC:
             perfcounter.InstanceName = "_Total"
             ' The first NextValue of a performance counter returns 0. This call gives later reads
             ' in Get_CPU_Usage a baseline.
-            cpu_test_value = CInt(perfcounter.NextValue.ToString)
+            cpu_test_value = CInt(perfcounter.NextValue)
             update_CPU_with_pc = True
         Catch
             ' When both sources fail, Get_CPU_Usage stays on the MzUt query and falls back to 0.
@@ -397,7 +397,7 @@ ATTEMPT_PC:
             If update_CPU_with_pc = False Then
                 Return CInt(MzUt.CPUUsage.CPUUsage.Create.Query.ToString)
             End If
-            Return CInt(perfcounter.NextValue.ToString)
+            Return CInt(perfcounter.NextValue)
         Catch
             Return 0
         End Try
