@@ -336,15 +336,15 @@ As_Older_Priority:
     Private Sub CPU_Manager_Tick() Handles CPU_Manager.Tick
         For Each p As Process In Process.GetProcesses
             For Each item As ListViewItem In Main.ListView2.Items
-                If p.ProcessName = item.Text Then
-                    Try
+                Try
+                    If p.ProcessName = item.Text Then
                         ' Column 2 holds the affinity mask as a decimal number, so "3" allows
                         ' processors 0 and 1. Each process has its own Try so that one that
-                        ' refuses or has exited does not stop the rest.
+                        ' refuses or has exited, even before its name is read, does not stop the rest.
                         p.ProcessorAffinity = CType(CLng(item.SubItems(2).Text), IntPtr)
-                    Catch
-                    End Try
-                End If
+                    End If
+                Catch
+                End Try
             Next
         Next
     End Sub

@@ -60,6 +60,23 @@ Public Class CPUManagerTests
     End Sub
 
     <Fact>
+    Public Sub CPU_Manager_Keeps_Running_While_Other_Processes_Start_And_Exit()
+        Microsoft.Win32.Registry.SetValue(Key, "CPU_Manager", "1")
+        Microsoft.Win32.Registry.SetValue(Key & "\CPUManage", Name, 1)
+        Quit()
+        Start(Fresh:=False)
+        Using Runner As Process = Process.Start("/bin/bash", "-c ""while :; do /bin/true; done""")
+            Try
+                ' The manager passes every 2 s: a few passes while processes exit beneath them.
+                Thread.Sleep(5000)
+                Assert.True(Running())
+            Finally
+                Runner.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Dialog1_Turns_Boxes_Into_Masks_And_Names_And_A_Mask_Into_Boxes()
         Dim Count As String = Environment.GetEnvironmentVariable("NUMBER_OF_PROCESSORS")
         Try

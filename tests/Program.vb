@@ -21,7 +21,13 @@ Public Module Program
                                   UI = New Control()
                                   UI.CreateControl()
                                   AddHandler MzCPU.Load, Sub() Loaded.Set()
-                                  Application.Run(MzCPU)
+                                  ' An exception that ends the program's message loop ends this thread, as it
+                                  ' would end the program, and is shown, but does not end the test run.
+                                  Try
+                                      Application.Run(MzCPU)
+                                  Catch Ex As Exception
+                                      Console.Error.WriteLine(Ex)
+                                  End Try
                               End Sub)
         UIThread.IsBackground = True
         UIThread.SetApartmentState(ApartmentState.STA)
